@@ -1,0 +1,2 @@
+Partial Class DSDoc
+End Class
