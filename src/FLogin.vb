@@ -37,6 +37,7 @@ Public Class FLogin
             MConnJSON.JSONPATH = "https://oxygen-api.example/v2/bali/release/"
             lbbranch.Text = "BALI"
         End If
+        If System.Configuration.ConfigurationManager.AppSettings("JsonPath") <> "" Then MConnJSON.JSONPATH = System.Configuration.ConfigurationManager.AppSettings("JsonPath")
 
         '' cek jumlah misc
         Dim Data As String = MConnJSON.JsonSpecialScalar("select count(*) from y_misc ", False)

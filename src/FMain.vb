@@ -23,6 +23,7 @@ Public Class FMain
         PVMain.ViewElement.BackColor = Color.Brown
 
         CreatedForm("NFirstPage", "INFORMASI")
+        PVMain.SelectedPage.Name = "PVInfo"
         PVMain.ViewElement.ContentArea.BackColor = Color.WhiteSmoke
         PVMain.ViewElement.ContentArea.BorderBoxStyle = BorderBoxStyle.SingleBorder
         PVMain.ViewElement.ContentArea.BorderColor = Color.Gray
@@ -84,6 +85,24 @@ Public Class FMain
         Return PromptForm
     End Function
 
+    ''' <summary>
+    ''' Shows only the menu items whose position in the rights string (as FXUserManage.UserRightALL
+    ''' writes it) holds "1"; a menu with no item left is hidden too.
+    ''' </summary>
+    Sub UserRight(PrmRight As String)
+        Dim Rights As New Dictionary(Of Integer, ToolStripMenuItem) From {
+            {1, MSMasterPriceCat}, {2, MSMasterCustomer}, {3, MSMasterItems}, {4, MSMasterTube}, {5, MSMasterTubePrice},
+            {11, MSTransaksiPenjualan}, {12, MSTransaksiPrint}, {21, MSPiutangPelunasan},
+            {31, MSTabungMasuk}, {32, MSTabungMutasi}, {33, MSTabungAfkir},
+            {41, MSRepHarga}, {42, MSRepPenjualan}, {43, MSRepTabung}, {44, MSRepPiutang}, {45, MSRepPenerimaan}, {46, MSRepTabungOwner}}
+        For Each R In Rights
+            R.Value.Available = PrmRight.Length > R.Key AndAlso PrmRight(R.Key) = "1"
+        Next
+        For Each Menu As ToolStripMenuItem In {MSMaster, MSTransaksi, MSPiutang, MSTabung, MSReport}
+            Menu.Available = Menu.DropDownItems.Cast(Of ToolStripItem).Any(Function(m) m.Available)
+        Next
+    End Sub
+
 #End Region
 
 #Region "Form Load"
@@ -135,6 +154,7 @@ Public Class FMain
         UserRight(VRight)
         WidthRes = My.Computer.Screen.WorkingArea.Width
         Me.Height = My.Computer.Screen.WorkingArea.Height
+        CreatedPageView()
 
         getconfigprinter()
         ' Must come before the label below, which shows VarKetToko loaded here.

@@ -8,7 +8,7 @@ Public Class FXMainAdmin
         While True
             Try
                 If My.Computer.Network.IsAvailable Then
-                    If My.Computer.Network.Ping("8.8.8.8") Then
+                    If My.Computer.Network.Ping(System.Configuration.ConfigurationManager.AppSettings("PingHost")) Then
                         SetLabelText(lbkoneksi, "Internet Online")
                     Else
                         SetLabelText(lbkoneksi, "Internet Offline")

@@ -1,0 +1,2 @@
+Public Class FConfirmationMedium
+End Class
