@@ -41,7 +41,7 @@ start_display() {
   fi
 }
 
-dotnet build "$ROOT/stubs/ApiServer/ApiServer.vbproj" -nologo -v q
+dotnet build "$ROOT/stubs/ApiServer/ApiServer.vbproj" -nologo -v q >/dev/null
 case "${1:-}" in
   test)
     start_db fresh; start_api; start_display
