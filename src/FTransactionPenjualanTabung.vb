@@ -53,7 +53,7 @@ Public Class FTransactionPenjualanTabung
         DGV2.Columns("tubecatnameb").Width = 130
         DGV2.Columns("tubeserialb").Width = 70
         DGV2.Columns("tubeownernameb").Width = 70
-        DGV2.Columns("ColDelb").Width = 30
+        DGV2.Columns("colDelb").Width = 30
     End Sub
     Private Sub FTransactionPenjualanFormula_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 

@@ -33,7 +33,7 @@ Public Class FXUserManage
         DGV1.Columns.Add(ColImg2)
 
         DGV1.Columns("id").Visible = False
-        DGV1.Columns("Nama").Width = 100
+        DGV1.Columns("nama").Width = 100
         DGV1.Columns("ColSel").Width = 40
         DGV1.Columns("ColDel").Width = 40
 

@@ -1,9 +1,10 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Answers the program's modal dialogs from a timer on the test's own thread: messages are
-''' acknowledged and their text kept, confirmations answered as Confirm says, and any other
-''' dialog handed to OnDialog (closed when that is not set).
+''' Answers the program's modal dialogs from a timer on the test's own thread, as a user would:
+''' messages are acknowledged and their text kept in Seen, confirmations answered as Confirm says,
+''' and any other dialog handed to OnDialog (closed when that is not set). The answer is posted
+''' to the dialog, so a dialog it opens in turn is answered too.
 ''' </summary>
 Public Class Dialogs
     Implements IDisposable
@@ -12,7 +13,7 @@ Public Class Dialogs
     Public Confirm As Boolean = True
     Public OnDialog As Action(Of Form)
     Private ReadOnly Handled As New HashSet(Of Form)
-    Private ReadOnly Clock As New Timer With {.Interval = 50}
+    Private ReadOnly Clock As New Timer With {.Interval = 30}
 
     Public Sub New()
         AddHandler Clock.Tick, AddressOf Answer
@@ -23,25 +24,68 @@ Public Class Dialogs
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible OrElse Not f.Modal OrElse Handled.Contains(f) Then Continue For
             Handled.Add(f)
+            Dim act As MethodInvoker
             If TypeOf f Is FMessage Then
                 Seen.Add(CType(f, FMessage).lbinfo.Text)
-                CType(f, FMessage).BtnYes.PerformClick()
+                act = Sub() CType(f, FMessage).BtnYes.PerformClick()
             ElseIf TypeOf f Is FConfirmation Then
-                Dim c As FConfirmation = f
-                Seen.Add(c.lbconf.Text)
-                If Confirm Then c.BtnYes.PerformClick() Else c.BtnNo.PerformClick()
+                Seen.Add(CType(f, FConfirmation).lbconf.Text)
+                Dim yes As Boolean = Confirm
+                act = Sub() If yes Then CType(f, FConfirmation).BtnYes.PerformClick() Else CType(f, FConfirmation).BtnNo.PerformClick()
             ElseIf OnDialog IsNot Nothing Then
                 Seen.Add(f.Name)
-                OnDialog(f)
+                Dim handler As Action(Of Form) = OnDialog
+                act = Sub() handler(f)
             Else
                 Seen.Add(f.Text)
-                f.Close()
+                act = Sub() f.Close()
             End If
+            f.BeginInvoke(act)
         Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Clock.Dispose()
+    End Sub
+End Class
+
+''' <summary>
+''' Each test starts the program afresh: its own dialog answerer, and at the end every window
+''' of the test is disposed, so the program's default form instances start anew.
+''' </summary>
+Public MustInherit Class UiTest
+    Implements IDisposable
+
+    Protected ReadOnly D As New Dialogs
+    Protected ReadOnly Id As String = Guid.NewGuid().ToString("N").Substring(0, 6).ToUpper()
+
+    Friend ReadOnly Property Forms As RallaBex.My.MyProject.MyForms
+        Get
+            Return RallaBex.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Starts the program as its user does and logs in.</summary>
+    Protected Function LogIn(user As String, pwd As String) As FLogin
+        Dim form As New FLogin
+        form.Show()
+        form.tbuser.Text = user
+        form.tbpwd.Text = pwd
+        form.btnlogin.PerformClick()
+        Return form
+    End Function
+
+    ''' <summary>The main window of the seeded user with every right.</summary>
+    Protected Function Main() As FMain
+        LogIn("admin", "admin")
+        Return Forms.FMain
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        D.Dispose()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
     End Sub
 End Class
 
@@ -54,12 +98,19 @@ Public Module Ui
         GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {args})
     End Sub
 
+    ''' <summary>A grid cell typed into and left.</summary>
+    Public Sub EditCell(grid As DataGridView, row As Integer, column As String, value As Object)
+        grid.CurrentCell = grid.Rows(row).Cells(column)
+        grid.CurrentCell.Value = value
+        GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(grid.Columns(column).Index, row)})
+    End Sub
+
     ''' <summary>Enter pressed in a box.</summary>
     Public Sub PressEnter(box As Control)
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {New KeyPressEventArgs(ChrW(13))})
     End Sub
 
-    ''' <summary>The row of a grid whose cell in the column holds the text.</summary>
+    ''' <summary>The row of a grid whose cell in the column holds the text, or -1.</summary>
     Public Function RowOf(grid As DataGridView, column As String, text As String) As Integer
         For i As Integer = 0 To grid.Rows.Count - 1
             If Convert.ToString(grid.Rows(i).Cells(column).Value) = text Then Return i
@@ -71,13 +122,12 @@ Public Module Ui
         Return MConnJSON.JsonSpecialScalar(sql, False)
     End Function
 
-    ''' <summary>Starts the program as its user does and logs in; gives the main window.</summary>
-    Public Function LogIn(user As String, pwd As String, dialogs As Dialogs) As FLogin
-        Dim form As New FLogin
-        form.Show()
-        form.tbuser.Text = user
-        form.tbpwd.Text = pwd
-        form.btnlogin.PerformClick()
-        Return form
+    Public Sub Sql(statement As String)
+        MConnJSON.JsonSpecial(statement, New DataTable)
+    End Sub
+
+    ''' <summary>The text a report viewer shows.</summary>
+    Public Function Shown(viewer As CrystalDecisions.Windows.Forms.CrystalReportViewer) As String
+        Return viewer.Controls(0).Text
     End Function
 End Module
