@@ -45,7 +45,8 @@ dotnet build "$ROOT/stubs/ApiServer/ApiServer.vbproj" -nologo -v q >/dev/null
 case "${1:-}" in
   test)
     start_db fresh; start_api; start_display
-    dotnet test "$ROOT/tests/RallaBex.Tests.vbproj" -nologo
+    dotnet build "$ROOT/tests/RallaBex.Tests.vbproj" -nologo -v q
+    cd "$ROOT/tests/bin/Debug/net48" && mono xunit.console.exe RallaBex.Tests.dll -parallel none
     ;;
   start)
     dotnet build "$ROOT/src/RallaBex.vbproj" -nologo -v q

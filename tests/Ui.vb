@@ -12,6 +12,7 @@ Public Class Dialogs
     Public ReadOnly Seen As New List(Of String)
     Public Confirm As Boolean = True
     Public OnDialog As Action(Of Form)
+    Public Failure As Exception
     Private ReadOnly Handled As New HashSet(Of Form)
     Private ReadOnly Clock As New Timer With {.Interval = 30}
 
@@ -35,7 +36,14 @@ Public Class Dialogs
             ElseIf OnDialog IsNot Nothing Then
                 Seen.Add(f.Name)
                 Dim handler As Action(Of Form) = OnDialog
-                act = Sub() handler(f)
+                act = Sub()
+                          Try
+                              handler(f)
+                          Catch ex As Exception
+                              If Failure Is Nothing Then Failure = ex
+                              f.Close()
+                          End Try
+                      End Sub
             Else
                 Seen.Add(f.Text)
                 act = Sub() f.Close()
@@ -57,6 +65,10 @@ Public MustInherit Class UiTest
     Implements IDisposable
 
     Protected ReadOnly D As New Dialogs
+
+    Public Sub New()
+        MConnJSON.JSONPATH = System.Configuration.ConfigurationManager.AppSettings("JsonPath")
+    End Sub
     Protected ReadOnly Id As String = Guid.NewGuid().ToString("N").Substring(0, 6).ToUpper()
 
     Friend ReadOnly Property Forms As RallaBex.My.MyProject.MyForms
@@ -86,6 +98,7 @@ Public MustInherit Class UiTest
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
+        If D.Failure IsNot Nothing Then Throw New Exception("A dialog's answer failed", D.Failure)
     End Sub
 End Class
 

@@ -15,7 +15,7 @@ Friend Class Db
     End Sub
 
     Public Function Rows(sql As String, ParamArray args As Object()) As List(Of Dictionary(Of String, String))
-        Return Query(Conn, Tx, sql, args)
+        Return Query(Conn, Tx, sql, False, args)
     End Function
 
     ''' <summary>Runs a statement; gives the id it inserted, if any.</summary>
@@ -33,7 +33,7 @@ Friend Class Db
     Public Shared Function Fields(obj As JsonElement, ParamArray leaveOut As String()) As List(Of KeyValuePair(Of String, Object))
         Dim list As New List(Of KeyValuePair(Of String, Object))
         For Each p As JsonProperty In obj.EnumerateObject()
-            If leaveOut.Contains(p.Name) Then Continue For
+            If p.Name = "" OrElse leaveOut.Contains(p.Name) Then Continue For
             If Not Regex.IsMatch(p.Name, "^[a-z_]+$") Then Throw New ArgumentException("Bad field " & p.Name)
             list.Add(New KeyValuePair(Of String, Object)(p.Name, Text(obj, p.Name)))
         Next

@@ -39,7 +39,7 @@ Module Program
             Using conn As New MySqlConnection(ConnString)
                 conn.Open()
                 If name = "special" OrElse name = "specialscalar" Then
-                    Dim rows = Query(conn, Nothing, ClientSql(body))
+                    Dim rows = Query(conn, Nothing, ClientSql(body), True)
                     If name = "special" Then
                         answer = JsonSerializer.Serialize(rows)
                     Else
@@ -76,11 +76,12 @@ Module Program
     End Function
 
     ''' <summary>Runs SQL and gives its rows with every value as text; a repeated column name keeps
-    ''' its first value.</summary>
-    Friend Function Query(conn As MySqlConnection, tx As MySqlTransaction, sql As String, ParamArray args As Object()) As List(Of Dictionary(Of String, String))
+    ''' its first value. For the client, a query without rows answers one row of empty values, so
+    ''' that its columns are known (MConnJSON.JsonSpecial drops that row).</summary>
+    Friend Function Query(conn As MySqlConnection, tx As MySqlTransaction, sql As String, Optional forClient As Boolean = False, Optional args As Object() = Nothing) As List(Of Dictionary(Of String, String))
         Dim rows As New List(Of Dictionary(Of String, String))
         Using cmd As New MySqlCommand(sql, conn, tx)
-            For i As Integer = 0 To args.Length - 1 Step 2
+            For i As Integer = 0 To If(args Is Nothing, 0, args.Length) - 1 Step 2
                 cmd.Parameters.AddWithValue(CStr(args(i)), args(i + 1))
             Next
             Using r As MySqlDataReader = cmd.ExecuteReader()
@@ -91,6 +92,9 @@ Module Program
                     Next
                     rows.Add(row)
                 End While
+                If forClient AndAlso rows.Count = 0 AndAlso r.FieldCount > 0 Then
+                    rows.Add(Enumerable.Range(0, r.FieldCount).Select(Function(c) r.GetName(c)).Distinct().ToDictionary(Function(n) n, Function(n) ""))
+                End If
             End Using
         End Using
         Return rows
