@@ -108,7 +108,7 @@ Public Module Ui
         grid.CurrentCell = grid.Rows(row).Cells(column)
         Dim args As New DataGridViewCellEventArgs(grid.Columns(column).Index, row)
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {args})
-        GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {args})
+        If row < grid.Rows.Count Then GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {args})
     End Sub
 
     ''' <summary>A grid cell typed into and left.</summary>
