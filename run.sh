@@ -10,6 +10,7 @@ SOCK="$RUN/mysql.sock"
 mkdir -p "$RUN"
 export MONO_IOMAP=all
 export RALLABEX_DB="Server=$SOCK;Protocol=Unix;User ID=root;Database=rallabex"
+STARTED=()
 
 start_db() {
   if [ ! -d "$RUN/db/mysql" ]; then
@@ -17,6 +18,7 @@ start_db() {
   fi
   if ! mariadb-admin --socket="$SOCK" -uroot ping >/dev/null 2>&1; then
     mariadbd --user=root --datadir="$RUN/db" --socket="$SOCK" --skip-networking --pid-file="$RUN/mysql.pid" >"$RUN/db.log" 2>&1 &
+    STARTED+=($!)
     for _ in $(seq 60); do mariadb-admin --socket="$SOCK" -uroot ping >/dev/null 2>&1 && break; sleep 1; done
   fi
   if [ "$1" = fresh ] || ! mariadb --socket="$SOCK" -uroot -e "use rallabex" 2>/dev/null; then
@@ -29,6 +31,7 @@ start_db() {
 start_api() {
   if ! curl -s -o /dev/null http://127.0.0.1:8686/; then
     dotnet "$ROOT/stubs/ApiServer/bin/Debug/net10.0/ApiServer.dll" >"$RUN/api.log" 2>&1 &
+    STARTED+=($!)
     for _ in $(seq 30); do curl -s -o /dev/null http://127.0.0.1:8686/ && break; sleep 1; done
   fi
 }
@@ -36,6 +39,7 @@ start_api() {
 start_display() {
   if [ -z "${DISPLAY:-}" ]; then
     Xvfb :99 -screen 0 1280x1024x24 >"$RUN/xvfb.log" 2>&1 &
+    STARTED+=($!)
     export DISPLAY=:99
     sleep 1
   fi
@@ -44,6 +48,7 @@ start_display() {
 dotnet build "$ROOT/stubs/ApiServer/ApiServer.vbproj" -nologo -v q >/dev/null
 case "${1:-}" in
   test)
+    trap 'kill "${STARTED[@]}" 2>/dev/null || true' EXIT
     start_db fresh; start_api; start_display
     dotnet build "$ROOT/tests/RallaBex.Tests.vbproj" -nologo -v q
     cd "$ROOT/tests/bin/Debug/net48" && mono xunit.console.exe RallaBex.Tests.dll -parallel none
