@@ -181,6 +181,8 @@ Public Class TransactionTests
         Sell(m, True)
         m.MSTabungMasuk.PerformClick()
         Dim r = Forms.FTubeReturn
+        r.BtnOK.PerformClick()
+        Assert.Contains("Pilih Tabung", D.Seen)
         r.tbcustname.Text = Cust
         PressEnter(r.tbcustname)
         Assert.Equal(2, r.DGV1.Rows.Count)
