@@ -62,12 +62,13 @@ Friend Class Db
         Exec("UPDATE " & table & " SET " & String.Join(",", fields.Select(Function(f) f.Key & "=@" & f.Key)) & " WHERE " & keyName & "=@key", args.ToArray())
     End Sub
 
-    ''' <summary>Moves a cylinder and writes its history row.</summary>
+    ''' <summary>Moves a cylinder and writes its history row; with toid Nothing it stays where it is.</summary>
     Public Sub MoveTube(tubeid As String, histdate As String, histcat As String, remarks As String, refcode As String, toid As String, toname As String, createdname As String)
         Dim serial As String = "", fromid As String = "", fromname As String = ""
         For Each p In Rows("SELECT tubeserial, lastposition_id, lastposition_name FROM t_tubeposition WHERE tubeid=@t", "@t", tubeid)
             serial = p("tubeserial") : fromid = p("lastposition_id") : fromname = p("lastposition_name")
         Next
+        If toid Is Nothing Then toid = fromid : toname = fromname
         Exec("UPDATE t_tubeposition SET lastposition_id=@i, lastposition_name=@n, lastupdate_date=now() WHERE tubeid=@t", "@i", toid, "@n", toname, "@t", tubeid)
         Exec("INSERT INTO t_tubehistory (tubeid, tubeserial, histdate, histcat, histremarks, histrefcode, fromid, fromname, toid, toname, createdname) VALUES (@t,@s,@d,@c,@r,@f,@fi,@fn,@ti,@tn,@u)",
              "@t", tubeid, "@s", serial, "@d", histdate, "@c", histcat, "@r", remarks, "@f", refcode, "@fi", fromid, "@fn", fromname, "@ti", toid, "@tn", toname, "@u", createdname)
@@ -235,10 +236,7 @@ Module Endpoints
         Dim h As JsonElement = all.GetProperty("cy_tubedefect")
         For Each t As JsonElement In List(all, "cy_tubedetail")
             Dim id As String = Db.Text(t, "tubeid")
-            Dim pos = db.Rows("SELECT lastposition_id, lastposition_name FROM t_tubeposition WHERE tubeid=@t", "@t", id)
-            Dim toid As String = If(pos.Count > 0, pos(0)("lastposition_id"), "0")
-            Dim toname As String = If(pos.Count > 0, pos(0)("lastposition_name"), "FENSAREX")
-            db.MoveTube(id, Db.Text(h, "defectdate"), "AF", Db.Text(h, "remarks"), "", toid, toname, Db.Text(h, "createdname"))
+            db.MoveTube(id, Db.Text(h, "defectdate"), "AF", Db.Text(h, "remarks"), "", Nothing, Nothing, Db.Text(h, "createdname"))
             db.Exec("UPDATE t_tubehistory SET histrefcode=concat('AF/', date_format(histdate,'%y%m'), '/', lpad(histid,5,'0')) WHERE histid=last_insert_id()")
             db.Exec("UPDATE t_tubelist SET tubestatus='AF' WHERE tubeid=@t", "@t", id)
             db.Exec("UPDATE t_tubeposition SET status='AF' WHERE tubeid=@t", "@t", id)
