@@ -238,7 +238,7 @@ Module Endpoints
             Dim id As String = Db.Text(t, "tubeid")
             db.MoveTube(id, Db.Text(h, "defectdate"), "AF", Db.Text(h, "remarks"), "", Nothing, Nothing, Db.Text(h, "createdname"))
             db.Exec("UPDATE t_tubehistory SET histrefcode=concat('AF/', date_format(histdate,'%y%m'), '/', lpad(histid,5,'0')) WHERE histid=last_insert_id()")
-            db.Exec("UPDATE t_tubelist SET tubestatus='AF' WHERE tubeid=@t", "@t", id)
+            db.Exec("UPDATE t_tubelist SET tubestatus='AF', status='AF' WHERE tubeid=@t", "@t", id)
             db.Exec("UPDATE t_tubeposition SET status='AF' WHERE tubeid=@t", "@t", id)
         Next
         Return Nothing
