@@ -36,6 +36,7 @@ Public Class FChangePassword
 
             sql = "UPDATE u_user SET userpwd = '" & Replace(tbnewpwd.Text, "'", "''") & "' where username = '" & Replace(MVariable.VUserName, "'", "''") & "' "
             MConnJSON.JsonSpecial(sql, MVariable.dt)
+            MVariable.VPwd = tbnewpwd.Text
             MCommon.SMessage("Password sudah diganti" & vbCrLf & "Gunakan pada login selanjutnya")
             tbnewpwd.Text = "" : tboldpwd.Text = "" : tbconfirmpwd.Text = ""
         Else

@@ -102,6 +102,11 @@ Public Class FMasterItems
             ElseIf DTResult.Rows(0).Item("hasstock") = "F" Then
                 DGV1.Rows(vRowID).Cells("hasstock").Value = "Tidak"
             End If
+            If DTResult.Rows(0).Item("hastube") = "T" Then
+                DGV1.Rows(vRowID).Cells("hastube").Value = "Ya"
+            ElseIf DTResult.Rows(0).Item("hastube") = "F" Then
+                DGV1.Rows(vRowID).Cells("hastube").Value = "Tidak"
+            End If
 
             If DTResult.Rows(0).Item("isformula") = "T" Then
                 DGV1.Rows(vRowID).Cells("isformula").Value = "Ya"

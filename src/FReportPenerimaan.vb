@@ -51,7 +51,11 @@ Public Class FReportPenerimaan
         Dim VarDateUntil As String = Format(DTP2A.Value, "yyyy-MM-dd 23:59:59")
 
         Dim VarTextPeriode As String = ""
-        VarTextPeriode = Format(DTP1A.Value, "dd/MM/yy") & " s/d " & Format(DTP2A.Value, "dd/MM/yy")
+        If CheckBox5.Checked = False Then
+            VarTextPeriode = Format(DTP1A.Value, "dd/MM/yy") & " s/d " & Format(DTP2A.Value, "dd/MM/yy")
+        Else
+            VarTextPeriode = "Semua"
+        End If
         Dim VarCustName As String
         Dim VarPaymentName As String
         Dim cm As String
@@ -61,7 +65,11 @@ Public Class FReportPenerimaan
         cm &= " a.plname as `paymentname`,a.csname as `remarks` "
         cm &= " FROM d_cashsyst a"
         cm &= " WHERE "
-        cm &= " (date(a.csdate) between '" & VarDateFrom & "' and '" & VarDateUntil & "') "
+        If CheckBox5.Checked = False Then
+            cm &= " (date(a.csdate) between '" & VarDateFrom & "' and '" & VarDateUntil & "') "
+        Else
+            cm &= " (1 = 1) "
+        End If
         ' An empty id turns this test into LIKE '%%', which drops the customer filter; rows whose
         ' sourceid is NULL still never match.
         cm &= " and  (if ('" & SqlText(CustDataA(1)) & "'='',sourceid like '%%', sourceid = '" & SqlText(CustDataA(1)) & "'))  "

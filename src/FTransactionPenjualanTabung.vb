@@ -114,9 +114,9 @@ Public Class FTransactionPenjualanTabung
         Dim TotalNonBBS As Integer = 0
         Dim i As Integer
         For i = 0 To DGV2.Rows.Count - 1
-            ' Only owner "BBS" counts as the company's own. Any other owner, including an empty
+            ' Only owner "FENSAREX" counts as the company's own. Any other owner, including an empty
             ' cell, counts as MR.
-            If DGV2.Rows(i).Cells("tubeownernameb").Value = "BBS" Then
+            If DGV2.Rows(i).Cells("tubeownernameb").Value = "FENSAREX" Then
                 TotalBBS = TotalBBS + 1
             Else
                 TotalNonBBS = TotalNonBBS + 1
@@ -206,7 +206,7 @@ Public Class FTransactionPenjualanTabung
                     DataNew(i, 3) = DGV2.Rows(i).Cells("tubeownernameb").Value
                     DataNew(i, 4) = DGV2.Rows(i).Cells("tubecatidb").Value
                     DataNew(i, 5) = DGV2.Rows(i).Cells("tubecatnameb").Value
-                    If DGV2.Rows(i).Cells("tubeownernameb").Value = "BBS" Then
+                    If DGV2.Rows(i).Cells("tubeownernameb").Value = "FENSAREX" Then
                         ITotalBBS = Val(ITotalBBS) + 1
                     Else
                         ITotalNonBBS = Val(ITotalNonBBS) + 1
@@ -233,7 +233,7 @@ Public Class FTransactionPenjualanTabung
                     DataNew(i, 3) = DGV2.Rows(i).Cells("tubeownernameb").Value
                     DataNew(i, 4) = DGV2.Rows(i).Cells("tubecatidb").Value
                     DataNew(i, 5) = DGV2.Rows(i).Cells("tubecatnameb").Value
-                    If DGV2.Rows(i).Cells("tubeownernameb").Value = "BBS" Then
+                    If DGV2.Rows(i).Cells("tubeownernameb").Value = "FENSAREX" Then
                         ITotalBBS = Val(ITotalBBS) + 1
                     Else
                         ITotalNonBBS = Val(ITotalNonBBS) + 1

@@ -149,7 +149,7 @@ Public Class FTubeMutation
 
     End Sub
     Sub ClearData()
-        SetDataCust("", "")
+        SetDataCust("0", "FENSAREX")
         tbRemarks.Text = ""
         DGV1.Rows.Clear()
     End Sub

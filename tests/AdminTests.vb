@@ -22,6 +22,11 @@ Public Class AdminTests
         f.tbconfirmpwd.Text = "new"
         f.btnlogin.PerformClick()
         Assert.Equal("new", Scalar("select userpwd from u_user where username = 'pw" & Id & "'"))
+        f.tboldpwd.Text = "new"
+        f.tbnewpwd.Text = "newer"
+        f.tbconfirmpwd.Text = "newer"
+        f.btnlogin.PerformClick()
+        Assert.Equal("newer", Scalar("select userpwd from u_user where username = 'pw" & Id & "'"))
     End Sub
 
     <Fact>

@@ -101,10 +101,12 @@ Public Class MasterTests
                          Dim e As FMasterItemsEdit = dlg
                          Assert.Equal("M3", e.tbmetric.Text)
                          e.tbmetric.Text = "KG"
+                         e.rbtubeno.Checked = True
                          e.BtnSave.PerformClick()
                      End Sub
         ClickCell(f.DGV1, 0, "ColEdit")
         Assert.Equal("KG", f.DGV1.Rows(0).Cells("tubecatmetric").Value)
+        Assert.Equal("Tidak", f.DGV1.Rows(0).Cells("hastube").Value)
 
         ClickCell(f.DGV1, 0, "ColDel")
         Assert.Contains("Items Dihapus", D.Seen)

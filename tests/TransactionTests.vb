@@ -70,6 +70,7 @@ Public Class TransactionTests
                                  t.tbtubeserial.Text = n
                                  PressEnter(t.tbtubeserial)
                              Next
+                             Assert.Equal("2", t.tbtotalbbs.Text)
                              t.BtnSearch.PerformClick()
                          ElseIf TypeOf dlg Is FTransactionChooseAction Then
                              CType(dlg, FTransactionChooseAction).BtnPrintInvSJ.PerformClick()
@@ -173,6 +174,13 @@ Public Class TransactionTests
         Dim receipt As String = Shown(r.CRV1).Split({vbLf}, StringSplitOptions.None).Single(Function(l) l.Contains(Cust))
         Assert.Contains(Scalar("select transcode from c_transaction where transid = '" & transid & "'"), receipt)
         Assert.Contains("PELUNASAN PIUTANG", receipt)
+        Sql("insert into d_cashsyst (csdate, csnoref, sourceid, sourcename, total) values (curdate() - interval 5 day, 'OLD" & Id & "', '" & CustId & "', '" & Cust & "', 1)")
+        r.BtnRepA.PerformClick()
+        Assert.DoesNotContain("OLD" & Id, Shown(r.CRV1))
+        r.CheckBox5.Checked = True
+        r.BtnRepA.PerformClick()
+        Assert.Contains("OLD" & Id, Shown(r.CRV1))
+        Assert.Contains("VarPeriode = Semua", Shown(r.CRV1))
     End Sub
 
     <Fact>
@@ -204,15 +212,42 @@ Public Class TransactionTests
         t.BtnOK.PerformClick()
         Assert.Contains("Tabung Mutasi - Disimpan", D.Seen)
         Assert.Equal(Cust, Position("0001"))
+        t.tbSerial.Text = "0001"
+        PressEnter(t.tbSerial)
+        t.BtnOK.PerformClick()
+        Assert.Equal("FENSAREX", Position("0001"))
 
         m.MSTabungAfkir.PerformClick()
         Dim a = Forms.FTubeAfkir
         a.cbprefix.Text = Prefix
-        a.tbSerial.Text = "0002"
-        PressEnter(a.tbSerial)
+        For Each n In {"0001", "0002"}
+            a.tbSerial.Text = n
+            PressEnter(a.tbSerial)
+        Next
         a.BtnOK.PerformClick()
         Assert.Contains("Tabung Afkir - Disimpan", D.Seen)
         Assert.Equal("AF", Scalar("select tubestatus from t_tubelist where tubeserial = '" & Prefix & "0002'"))
+        a.tbSerial.Text = "0002"
+        PressEnter(a.tbSerial)
+        Assert.Equal("TIDAK TERSEDIA " & Prefix & "0002", a.lblastnumber.Text)
+        t.tbSerial.Text = "0001"
+        PressEnter(t.tbSerial)
+        Assert.Equal("TIDAK TERSEDIA " & Prefix & "0001", t.lblastnumber.Text)
+        Dim remark As String = ""
+        D.OnDialog = Sub(dlg)
+                         Dim x As FTransactionPenjualanTabung = dlg
+                         x.tbtubeserial.Text = "0001"
+                         PressEnter(x.tbtubeserial)
+                         remark = x.lbremarks.Text
+                         x.Close()
+                     End Sub
+        m.MSTransaksiPenjualan.PerformClick()
+        Dim s = Forms.FTransactionPenjualan
+        s.tbcustname.Text = Cust
+        s.BtnCustomerPick.PerformClick()
+        s.tbsearch.Text = "Tube" & Id
+        PressEnter(s.tbsearch)
+        Assert.Equal("No Tabung tidak Ditemukan - " & Prefix & "0001", remark)
 
         m.MSRepTabung.PerformClick()
         Dim rep = Forms.FReportTabung
