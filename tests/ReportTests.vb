@@ -17,16 +17,6 @@ Public Class ReportTests
         Sql("insert into t_tubeposition (tubeid, tubeserial, lastposition_id, lastposition_name) select tubeid, tubeserial, if(tubeserial like 'RS%', '" & cust & "', '0'), if(tubeserial like 'RS%', 'RCust" & Id & "', 'FENSAREX') from t_tubelist where tubeserial in ('RS" & Id & "', 'RD" & Id & "')")
     End Sub
 
-    Private Function PickCustomer(button As Button) As Boolean
-        D.OnDialog = Sub(dlg)
-                         Dim s As FSearchCustomer = dlg
-                         s.tbsearch.Text = "RCust" & Id
-                         s.BtnSearch.PerformClick()
-                     End Sub
-        button.PerformClick()
-        Return True
-    End Function
-
     <Fact>
     Public Sub PriceReports()
         Dim m = Main()
@@ -35,7 +25,7 @@ Public Class ReportTests
         f.BtnRepA.PerformClick()
         Assert.Contains("PR" & Id & " | 78 | RItem" & Id & " | 2500.00", Shown(f.CRV1))
         Assert.Contains("VarPriceCatName = Semua", Shown(f.CRV1))
-        PickCustomer(f.BtnCustSearchB)
+        PickCustomer(f.BtnCustSearchB, "RCust" & Id)
         f.BtnRepB.PerformClick()
         Assert.Contains("RCust" & Id & " | PR" & Id & " |  |  | 1 | 111000.00", Shown(f.CRV1))
         f.SetDataItemA("999999", "none")
@@ -48,7 +38,7 @@ Public Class ReportTests
         Dim m = Main()
         m.MSRepPenjualan.PerformClick()
         Dim f = Forms.FReportPenjualan
-        PickCustomer(f.BtnCustSearchA)
+        PickCustomer(f.BtnCustSearchA, "RCust" & Id)
         f.BtnRepA.PerformClick()
         Assert.Contains("Data Tidak Ditemukan", D.Seen)
         f.rbnonppn.Checked = True
@@ -70,7 +60,7 @@ Public Class ReportTests
         Dim m = Main()
         m.MSRepTabung.PerformClick()
         Dim f = Forms.FReportTabung
-        PickCustomer(f.BtnCustSearchB)
+        PickCustomer(f.BtnCustSearchB, "RCust" & Id)
         f.BtnRepCustB.PerformClick()
         Assert.Contains("RS" & Id & " | ", Shown(f.CRV1))
         Assert.Contains("VarPosition = RCust" & Id, Shown(f.CRV1))
@@ -84,7 +74,7 @@ Public Class ReportTests
 
         m.MSRepTabungOwner.PerformClick()
         Dim o = Forms.FReportTabungOwner
-        PickCustomer(o.BtnCustSearchA)
+        PickCustomer(o.BtnCustSearchA, "RCust" & Id)
         o.BtnRepA.PerformClick()
         Assert.Contains("RS" & Id & " | RCust" & Id, Shown(o.CRV1))
         Assert.DoesNotContain("RD" & Id, Shown(o.CRV1))
@@ -95,7 +85,7 @@ Public Class ReportTests
         Dim m = Main()
         m.MSRepPiutang.PerformClick()
         Dim f = Forms.FReportPiutang
-        PickCustomer(f.BtnCustSearchA)
+        PickCustomer(f.BtnCustSearchA, "RCust" & Id)
         f.cball.Checked = True
         f.BtnRepA.PerformClick()
         Assert.Contains("RCust" & Id & " | ", Shown(f.CRV1))

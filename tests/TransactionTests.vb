@@ -154,12 +154,7 @@ Public Class TransactionTests
         Dim transid As String = Sell(m, True)
         m.MSPiutangPelunasan.PerformClick()
         Dim p = Forms.FTransactionPayment
-        D.OnDialog = Sub(dlg)
-                         Dim s As FSearchCustomer = dlg
-                         s.tbsearch.Text = Cust
-                         s.BtnSearch.PerformClick()
-                     End Sub
-        p.BtnCustomerPick.PerformClick()
+        PickCustomer(p.BtnCustomerPick, Cust)
         Assert.Equal(1, p.DGV1.Rows.Count)
         p.BtnSearch.PerformClick()
         Assert.Contains("Pilih Invoice", D.Seen)

@@ -93,6 +93,16 @@ Public MustInherit Class UiTest
         Return Forms.FMain
     End Function
 
+    ''' <summary>Clicks the button that opens the customer search and finds the customer there.</summary>
+    Protected Sub PickCustomer(button As Button, name As String)
+        D.OnDialog = Sub(dlg)
+                         Dim s As FSearchCustomer = dlg
+                         s.tbsearch.Text = name
+                         s.BtnSearch.PerformClick()
+                     End Sub
+        button.PerformClick()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         D.Dispose()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
