@@ -34,7 +34,7 @@ Public Class FChangePassword
                 Exit Sub
             End If
 
-            sql = "UPDATE u_user SET userpwd = '" & Replace(tbnewpwd.Text, "'", "''") & "' where username = '" & Replace(MVariable.VUserName, "'", "''") & "' "
+            sql = "UPDATE u_user SET userpwd = '" & Replace(Replace(tbnewpwd.Text, "\", "\\"), "'", "''") & "' where username = '" & Replace(Replace(MVariable.VUserName, "\", "\\"), "'", "''") & "' "
             MConnJSON.JsonSpecial(sql, MVariable.dt)
             MVariable.VPwd = tbnewpwd.Text
             MCommon.SMessage("Password sudah diganti" & vbCrLf & "Gunakan pada login selanjutnya")

@@ -21,12 +21,15 @@ Public Class FLogin
         If My.Computer.FileSystem.FileExists(Application.StartupPath + "/fensarex.txt") = False Then
             MsgBox("Set Program (Kode Error)")
             Application.Exit()
+            Exit Sub
         Else
-            Dim sr As New StreamReader("fensarex.txt", False)
+            Dim sr As New StreamReader(Application.StartupPath + "/fensarex.txt", False)
             veng = sr.ReadLine()
+            sr.Close()
             If veng <> "BBSLB" And veng <> "BBSBL" Then
                 MsgBox("Set Program (Kode Error)")
                 Application.Exit()
+                Exit Sub
             End If
         End If
 
@@ -66,6 +69,7 @@ Public Class FLogin
                 MVariable.VUserName = tbuser.Text.ToUpper
                 FXMainAdmin.Show()
                 Me.Close()
+                Exit Sub
             End If
         End If
         Dim dt As New DataTable

@@ -168,11 +168,11 @@ Public Class FMain
 #Region "PageList"
 
     ''' <summary>
-    ''' The choice is made from the selected page, not from e.Page. Removing the info page inserts a
+    ''' The choice is made from the page being removed, e.Page. Removing the info page inserts a
     ''' fresh one at index 0, so the tab strip is never left without it.
     ''' </summary>
     Private Sub PVMain_PageRemoving(sender As Object, e As RadPageViewCancelEventArgs) Handles PVMain.PageRemoving
-        If PVMain.SelectedPage.Name = "PVInfo" Then
+        If e.Page.Name = "PVInfo" Then
             Dim PVMenu As New RadPageViewPage With {.Name = "PVInfo", .Text = "INFORMASI"}
             PVMain.Pages.Insert(0, PVMenu)
             PVMain.SelectedPage = PVMenu
@@ -181,7 +181,7 @@ Public Class FMain
             ' still goes ahead.
             Try
                 Dim Frm As Form = New Form
-                Frm = CloseForm(PVMain.SelectedPage.Name)
+                Frm = CloseForm(e.Page.Name)
                 Frm.Close()
             Catch ex As Exception
 

@@ -37,7 +37,7 @@ Public Class FMasterCustomer
 
     Public Sub GetSave_Customer(ByVal VCustName As String)
         Dim cektempdt As New DataTable
-        MConnJSON.JsonSpecial("select * from a_customer where (custname like '%" & VCustName.ToString.Replace("'", "''").Replace(" ", "%") & "%') and custstatus = '' and status = ''", cektempdt)
+        MConnJSON.JsonSpecial("select * from a_customer where (custname like '%" & VCustName.ToString.Replace("\", "\\").Replace("'", "''").Replace(" ", "%") & "%') and custstatus = '' and status = ''", cektempdt)
         DGV1.Rows.Clear()
         For i = 0 To cektempdt.Rows.Count - 1 Step 1
             DGV1.Rows.Add()
@@ -71,7 +71,7 @@ Public Class FMasterCustomer
             Exit Sub
         End If
 
-        Dim sVal = MConnJSON.JsonSpecialScalar("select count(*) from a_customer where custname = '" & VCustName.Replace("'", "''") & "'  and custstatus = '' and status = ''", False)
+        Dim sVal = MConnJSON.JsonSpecialScalar("select count(*) from a_customer where custname = '" & VCustName.Replace("\", "\\").Replace("'", "''") & "'  and custstatus = '' and status = ''", False)
 
         If Val(sVal) > 0 Then
             MCommon.SMessage("Nama Customer sudah tersimpan")

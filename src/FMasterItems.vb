@@ -51,7 +51,7 @@ Public Class FMasterItems
     Sub GetSave_Items(ByVal VItemName As String)
         Dim DTResult As New DataTable
 
-        JsonSpecial("select * from t_tubecategory where (tubecatname like '%" & VItemName.ToString.Replace(" ", "%").Replace("'", "''") & "%') and tubecatstatus = '' and status = ''", DTResult)
+        JsonSpecial("select * from t_tubecategory where (tubecatname like '%" & VItemName.ToString.Replace(" ", "%").Replace("\", "\\").Replace("'", "''") & "%') and tubecatstatus = '' and status = ''", DTResult)
         DGV1.Rows.Clear()
         For vLoop = 0 To DTResult.Rows.Count - 1
             DGV1.Rows.Add()
@@ -142,7 +142,7 @@ Public Class FMasterItems
             Exit Sub
         End If
 
-        Dim ResultVal As String = JsonSpecialScalar("select count(*) from t_tubecategory where tubecatname = '" & vItemName.Replace("'", "''") & "'  and tubecatstatus = '' and status = ''", False)
+        Dim ResultVal As String = JsonSpecialScalar("select count(*) from t_tubecategory where tubecatname = '" & vItemName.Replace("\", "\\").Replace("'", "''") & "'  and tubecatstatus = '' and status = ''", False)
         If Val(ResultVal) > 0 Then
             SMessage("Nama Items sudah tersimpan")
             Exit Sub
@@ -215,8 +215,9 @@ Public Class FMasterItems
         tbdensity.Text = ""
         tbprefix.Text = ""
         tbmetric.Text = ""
-        rbstockyes.Checked = False
-        rbformulayes.Checked = False
+        rbstockno.Checked = True
+        rbformulano.Checked = True
+        rbtubeno.Checked = True
 
     End Sub
 

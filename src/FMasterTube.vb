@@ -145,7 +145,7 @@ Public Class FMasterTube
         ' Both the duplicate check and the insert use this combined value.
         Dim vpref As String = tbitemprefix.Text & tbtubeserial.Text
 
-        If vpref.Replace(" ", "") = "" Then
+        If tbtubeserial.Text.Replace(" ", "") = "" Then
             tbtubeserial.Focus()
             SMessage("Isi Nomor Tabung")
         Else

@@ -14,12 +14,12 @@ Public Class FMasterTubeEdit
             MCommon.SMessage("Error")
             Exit Sub
         Else
-            tbtubeserial.Text = dtM.Rows(0).Item("tubeserial")
-            tbremarks.Text = dtM.Rows(0).Item("tuberemarks")
+            tbtubeserial.Text = dtM.Rows(0).Item("tubeserial").ToString
+            tbremarks.Text = dtM.Rows(0).Item("tuberemarks").ToString
             SetDataItem(dtM.Rows(0).Item("tubecatid"), dtM.Rows(0).Item("tubecatname"))
             SetDataOwn(dtM.Rows(0).Item("tubeownerid"), dtM.Rows(0).Item("tubeownername"))
             SavedData(1) = VTUBEID
-            SavedData(2) = dtM.Rows(0).Item("tubeserial")
+            SavedData(2) = dtM.Rows(0).Item("tubeserial").ToString
         End If
     End Sub
     Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -51,7 +51,6 @@ Public Class FReportPiutang
         SQLstring += " and (a.total > a.totalpaid) "
         SQLstring += " and (a.arstatus = '')"
         SQLstring += " and (a.status = '')"
-        My.Computer.Clipboard.SetText(SQLstring)
 
         VarCustName = CustDataA(2)
         If CustDataA(2) = "" Then

@@ -49,9 +49,9 @@ Public Class FReportTabung
     End Sub
 
     Private Sub BtnRepA_Click(sender As Object, e As EventArgs) Handles BtnRepA.Click
-        ' The padded number is written back to the box, so "7" shows as "0007" and an empty box
-        ' becomes "0000".
-        tbtubeA.Text = tbtubeA.Text.ToString.PadLeft(4, "0"c)
+        ' The padded number is written back to the box, so "7" shows as "0007"; an empty box stays
+        ' empty and reports every serial.
+        If tbtubeA.Text <> "" Then tbtubeA.Text = tbtubeA.Text.ToString.PadLeft(4, "0"c)
         Dim DA As New DataTable
         ' mendapatkan data item
         Dim SDateA, SDateB As String
@@ -60,9 +60,9 @@ Public Class FReportTabung
         ' on the DTP2A date.
         SDateA = Format(DTP1A.Value, "yyyy-MM-dd 00:00:00").ToString
         SDateB = Format(DTP2A.Value, "yyyy-MM-dd 00:00:00").ToString
-        ' Prefix plus a four-digit number, e.g. "AB" and "12" give "AB0012"; it is matched with
+        ' Prefix plus the padded number, e.g. "AB" and "12" give "AB0012"; it is matched with
         ' LIKE '%…%', so any serial containing it is returned.
-        Dim VItemSerial As String = cbtubeprefix.Text + tbtubeA.Text.ToString.PadLeft(4, "0"c)
+        Dim VItemSerial As String = cbtubeprefix.Text + tbtubeA.Text.ToString
         Dim section As String = ""
         Dim VTitle As String = ""
         If cbinput.Checked = True Then section += "'R'," : VTitle += "Input / "

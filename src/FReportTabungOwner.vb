@@ -28,7 +28,6 @@ Public Class FReportTabungOwner
         ' An empty ID matches every owner via LIKE '%%'; any other ID must match exactly.
         statement += " and  (if ('" & VCustID & "'='',tubeownerid like '%%', tubeownerid = '" & VCustID & "'))  "
         statement += " and (a.status = '')"
-        My.Computer.Clipboard.SetText(statement)
         Dim VCustName As String = CustDataA(2)
         ' An empty name is shown on the report as "Semua".
         If CustDataA(2) = "" Then

@@ -25,7 +25,7 @@ Public Class FSearchItem
     Sub GetSave_Item(ByVal VItemName As String)
         Dim DTItem As New DataTable
         JsonSpecial("select * from t_tubecategory where " &
-                    "(tubecatname like '%" & VItemName.ToString.Replace("'", "''").Replace(" ", "%") & "%') and " &
+                    "(tubecatname like '%" & VItemName.ToString.Replace("\", "\\").Replace("'", "''").Replace(" ", "%") & "%') and " &
                     "tubecatstatus = '' and status = '' order by tubecatname", DTItem)
 
         DGV1.Rows.Clear()
@@ -97,6 +97,7 @@ Public Class FSearchItem
 
     End Sub
     Private Sub DGV1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV1.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
         If DGV1.Columns(DGV1.CurrentCell.ColumnIndex).Name = "ColSel" Then
             SelectData(VarSearchItem)
         End If
@@ -118,6 +119,11 @@ Public Class FSearchItem
 
     Private Sub tbsearch_TextChanged(sender As Object, e As EventArgs) Handles tbsearch.TextChanged
 
+    End Sub
+
+    Private Sub DGV1_KeyDown(sender As Object, e As KeyEventArgs) Handles DGV1.KeyDown
+        ' Enter picks the highlighted row (below), so the grid must not move down first.
+        If e.KeyCode = Keys.Enter Then e.Handled = True
     End Sub
 
     Private Sub DGV1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles DGV1.KeyPress

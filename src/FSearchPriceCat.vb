@@ -31,7 +31,7 @@ Public Class FSearchPriceCat
         ' order. Single quotes are doubled. An empty box lists every row that passes the status
         ' filters.
         Call MConnJSON.JsonSpecial("select * from t_pricecategory" & _
-                                   " where (pcname like '%" & VPcName.ToString.Replace("'", "''").Replace(" ", "%") & "%') and pcstatus = '' and pcname <> '' and status = ''", vdtB)
+                                   " where (pcname like '%" & VPcName.ToString.Replace("\", "\\").Replace("'", "''").Replace(" ", "%") & "%') and pcstatus = '' and pcname <> '' and status = ''", vdtB)
         ' The grid is cleared first so each search replaces the previous result instead of
         ' appending to it.
         DGV1.Rows.Clear()
@@ -108,6 +108,7 @@ Public Class FSearchPriceCat
     End Sub
 
     Private Sub DGV1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV1.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
         If DGV1.Columns(DGV1.CurrentCell.ColumnIndex).Name = "ColSel" Then
             ' Only the arrow column picks a row. Clicks on the name cell do nothing.
             Call SelectData(MVariable.VarSearchPriceCat)

@@ -224,6 +224,7 @@ Public Class FTransactionPenjualan
                     DGV1.Rows(dgvrFill).Cells("itemqty").Value = LoopQTY
                     DGV1.Rows(dgvrFill).Cells("itemqtyremarks").Value = ""
                     DGV1.Rows(dgvrFill).Cells("hasformula").Value = "F"
+                    DGV1.Rows(dgvrFill).Cells("hastube").Value = HasTube
 
                     dtV.RowFilter = "(pricecatid = '" + PriceCatData(1).ToString + "') and (tubecatid = '" + dtItem.Rows(0).Item("tubecatid").ToString + "')"
 
@@ -508,7 +509,7 @@ Public Class FTransactionPenjualan
             Dim HasTube As String
             Dim dgvrFill As Integer
 
-            ClearTubeData()
+            If DGV2.Rows.Count = 0 Then ClearTubeData()
             LoopQTY = 1
             HasTube = "T"
 
@@ -1001,6 +1002,7 @@ Public Class FTransactionPenjualan
                 ClearData()
             Else
                 DValid = "Error"
+                MCommon.SMessage("Error")
             End If
         Catch ex As Exception
             DValid = "Error"
@@ -1073,7 +1075,7 @@ Public Class FTransactionPenjualan
             ElseIf VRowItemHasTube = "F" Then
 
                 Dim FQTY As FTransactionPenjualanInsertQty
-                Dim VRowNewQty As Integer
+                Dim VRowNewQty As Double
                 FQTY = New FTransactionPenjualanInsertQty
                 FQTY.GetItemLabel(VRowItemName)
                 FQTY.tbqty.Text = Vrowqty
@@ -1085,7 +1087,7 @@ Public Class FTransactionPenjualan
 
                 Dim querytubetake As String
 
-                querytubetake = MConnJSON.JsonSpecialScalar("select tubecatmetric from t_tubecategory where tubecatid = '';", False)
+                querytubetake = MConnJSON.JsonSpecialScalar("select tubecatprefix from t_tubecategory where tubecatid = '" & SqlText(VRowItemID) & "';", False)
 
                 Dim EditTubeArray(Val(DGV2.Rows.Count) - 1, 5) As String
                 For i As Integer = 0 To DGV2.Rows.Count - 1
@@ -1210,6 +1212,8 @@ Public Class FTransactionPenjualan
                 MCommon.SMessage("Item Terpilih akan Dihapus")
                 DGV1.Rows.Clear()
                 DGV2.Rows.Clear()
+                ClearTubeData()
+                CalculatePrice()
             End If
 
             SetPriceCatData(drPricecat.Row("pcid").ToString, drPricecat.Row("pcname").ToString)
@@ -1291,7 +1295,7 @@ Public Class FTransactionPenjualan
             VSearchTube = cbtubeprefix.Text.ToString + tbtubeserial.Text.PadLeft(4, "0")
             tbtubeserial.Text = tbtubeserial.Text.PadLeft(4, "0")
 
-            dtVTube.RowFilter = "tubeserial = '" + VSearchTube + "'   "
+            dtVTube.RowFilter = "tubeserial = '" + VSearchTube.Replace("'", "''") + "'   "
 
             If dtVTube.Count = 1 Then
 

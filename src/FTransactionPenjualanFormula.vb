@@ -82,4 +82,8 @@ Public Class FTransactionPenjualanFormula
     Private Sub tbtb_TextChanged(sender As Object, e As EventArgs) Handles tbtb.TextChanged
         Formula()
     End Sub
+
+    Private Sub tbhasil_TextChanged(sender As Object, e As EventArgs) Handles tbhasil.TextChanged
+        Formula()
+    End Sub
 End Class

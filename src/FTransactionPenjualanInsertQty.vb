@@ -12,7 +12,8 @@ Public Class FTransactionPenjualanInsertQty
 
     Private Sub BtnSearch_Click(sender As Object, e As EventArgs) Handles BtnSearch.Click
         ' The text converts implicitly to Double, so the decimal separator follows the current
-        ' culture.
+        ' culture. A box that holds no number keeps the dialog open.
+        If Not IsNumeric(tbqty.Text) Then tbqty.Focus() : Exit Sub
         Dim QtyDefault As Double = tbqty.Text
         FTransactionPenjualan.GetQty(QtyDefault)
         Close()

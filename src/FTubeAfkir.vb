@@ -94,6 +94,8 @@ Public Class FTubeAfkir
             If DT1.Rows.Count = 1 Then
                 InsertDataTube(DT1.Rows(0).Item("tubeid").ToString, DT1.Rows(0).Item("tubeserial").ToString, DT1.Rows(0).Item("tubeownername").ToString)
                 lblastnumber.Text = DT1.Rows(0).Item("tubeserial").ToString
+                tbSerial.ForeColor = Color.Black
+                cbprefix.ForeColor = Color.Black
 
                 tbSerial.Text = ""
                 tbSerial.Focus()

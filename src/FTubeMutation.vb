@@ -126,6 +126,8 @@ Public Class FTubeMutation
             If DT.Rows.Count = 1 Then
                 InsertDataTube(DT.Rows(0)("tubeid").ToString, DT.Rows(0)("tubeserial").ToString, DT.Rows(0)("lastposition_id").ToString, DT.Rows(0)("lastposition_name").ToString, DT.Rows(0)("tubeownername").ToString)
                 lblastnumber.Text = DT.Rows(0)("tubeserial").ToString
+                tbSerial.ForeColor = Color.Black
+                cbprefix.ForeColor = Color.Black
                 tbSerial.Text = ""
                 tbSerial.Focus()
             ElseIf DT.Rows.Count = 0 Then

@@ -158,6 +158,7 @@ Public Class FTubeReturn
             If CustData(1) = "" Or CustData(1) = "0" Then
                 SMessage("Pilih Customer")
                 ShowSearchCustomer(tbcustname.Text)
+                e.Handled = True
                 Exit Sub
             End If
             ' Short serials are padded to 4 digits, so "12" becomes "0012", or "P0012" with prefix

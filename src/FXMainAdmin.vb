@@ -174,7 +174,7 @@ Public Class FXMainAdmin
     Private Sub PVMain_PageRemoving(sender As Object, e As RadPageViewCancelEventArgs) Handles PVMain.PageRemoving
         ' Closing the "PVInfo" tab inserts a new page with the same name at index 0, so the
         ' information tab always comes back.
-        If PVMain.SelectedPage.Name = "PVInfo" Then
+        If e.Page.Name = "PVInfo" Then
             Dim New_Page_INfo As New RadPageViewPage
             New_Page_INfo.Name = "PVInfo"
             New_Page_INfo.Text = "INFORMASI"
@@ -185,7 +185,7 @@ Public Class FXMainAdmin
             ' ahead.
             Try
                 Dim X As New Form
-                X = CloseForm(PVMain.SelectedPage.Name)
+                X = CloseForm(e.Page.Name)
                 X.Close()
             Catch ex As Exception
 

@@ -40,7 +40,7 @@ Public Class FXUserManage
     End Sub
     Sub GetUser(vkeyword As String)
         Dim dt As New DataTable
-        Call JsonSpecial("select * from u_user where  (username like '%" + vkeyword.Replace("'", "''") + "%')  and (userstatus = '')", dt)
+        Call JsonSpecial("select * from u_user where  (username like '%" + vkeyword.Replace("\", "\\").Replace("'", "''") + "%')  and (userstatus = '')", dt)
         DGV1.Rows.Clear()
         For i = 0 To dt.Rows.Count - 1
             DGV1.Rows.Add()
@@ -138,7 +138,7 @@ Public Class FXUserManage
     End Sub
 
     Sub SaveJSONAdd()
-        Dim Vcek As String = JsonSpecialScalar("select count(*) from u_user U where username = '" + tbnama.Text.Replace("'", "''") + "' and status = ''", False)
+        Dim Vcek As String = JsonSpecialScalar("select count(*) from u_user U where username = '" + tbnama.Text.Replace("\", "\\").Replace("'", "''") + "' and status = ''", False)
         If Val(Vcek) > 0 Then
             SMessage("user SUDAH TERDAFTAR")
         Else
@@ -181,7 +181,7 @@ Public Class FXUserManage
         TempCol(1) = "userstatus = 'D'"
 
         ReDim TempWHR(1)
-        TempWHR(1) = "username = '" + VdelID.Replace("'", "''") + "'"
+        TempWHR(1) = "username = '" + VdelID.Replace("\", "\\").Replace("'", "''") + "'"
 
         Dim q(1) As String
 
@@ -206,7 +206,7 @@ Public Class FXUserManage
         TempCol(1) = "userright = '" + userright + "'"
 
         ReDim TempWHR(1)
-        TempWHR(1) = "username = '" + EditID.Replace("'", "''") + "'"
+        TempWHR(1) = "username = '" + EditID.Replace("\", "\\").Replace("'", "''") + "'"
 
         Dim q(1) As String
 
@@ -229,7 +229,7 @@ Public Class FXUserManage
         TempCol(1) = "userpwd = username"
 
         ReDim TempWHR(1)
-        TempWHR(1) = "username = '" + EditID.Replace("'", "''") + "'"
+        TempWHR(1) = "username = '" + EditID.Replace("\", "\\").Replace("'", "''") + "'"
 
         Dim q(1) As String
 
@@ -282,7 +282,7 @@ Public Class FXUserManage
                 BtnResetPWD.Visible = True
                 EditID = DGV1.CurrentRow.Cells("id").Value.ToString
                 Dim dt As New DataTable
-                Call JsonSpecial("select * from u_user  where username = '" + EditID.Replace("'", "''") + "'", dt)
+                Call JsonSpecial("select * from u_user  where username = '" + EditID.Replace("\", "\\").Replace("'", "''") + "'", dt)
                 If dt.Rows.Count = 1 Then
                     lbedit.Visible = True
                     tbedit.Visible = True

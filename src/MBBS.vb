@@ -6,13 +6,11 @@ Module MBBS
         Dim file As System.IO.StreamReader
         Dim strArray() As String
         Dim lineCount As Integer
-        ' The existence check uses the startup folder, but the reader below opens "printer.bin"
-        ' relative to the current working directory.
         Dim FileExists As Boolean = My.Computer.FileSystem.FileExists(Application.StartupPath & "/printer.bin")
         Dim defaultsetting As System.Drawing.Printing.PrinterSettings
         If FileExists = True Then
             ReDim strArray(6)
-            file = New System.IO.StreamReader("printer.bin", False)
+            file = New System.IO.StreamReader(Application.StartupPath & "/printer.bin", False)
             line = file.ReadLine()
             strArray(1) = ""
             For lineCount = 1 To 2
@@ -21,6 +19,7 @@ Module MBBS
                 ' as empty.
                 strArray(lineCount) = line
             Next
+            file.Close()
             varPrinter = strArray(1)
             VarPaper = strArray(2)
             ' A missing or empty printer name falls back to the system default printer with A4,

@@ -16,7 +16,7 @@ Module MConnJSON
         Dim Q As String
         Q = ""
         For I = 1 To ColPrm.Length - 1
-            Q += """" & ColPrm(I) & """" & " : " & """" & ValPrm(I) & """"
+            Q += """" & ColPrm(I) & """" & " : " & JsonConvert.ToString(ValPrm(I))
             If Not (I = ColPrm.Length - 1) Then
                 Q += ","
             End If
@@ -125,6 +125,7 @@ Module MConnJSON
 
 
             Catch ex As Exception
+                DValid = "Error"
             End Try
         Catch ex As Exception
             DValid = "Error"
@@ -243,7 +244,7 @@ Module MConnJSON
     End Sub
 
     Public Sub JsonSpecial(ByVal QJSON As String, ByRef dtJSON As DataTable)
-        JsonExecute("[{""query"":""" & QJSON & ";""}]", "POST", "special", dtJSON)
+        JsonExecute("[{""query"":" & JsonConvert.ToString(QJSON & ";") & "}]", "POST", "special", dtJSON)
         Try
             If dtJSON.Rows.Count = 1 Then
                 Dim ICol As Integer
@@ -270,7 +271,7 @@ Module MConnJSON
             Dim TRes As String
             TRes = ""
             If Not QJSON = "" Then
-                TRes = CLiUploadScalar.UploadString(JSONPATH & "specialscalar", "POST", "[{""query"":""" & QJSON & ";""}]")
+                TRes = CLiUploadScalar.UploadString(JSONPATH & "specialscalar", "POST", "[{""query"":" & JsonConvert.ToString(QJSON & ";") & "}]")
             End If
             TRes = TRes.ToString().Replace(vbLf, "")
             TRes = TRes.ToString().Replace(vbCr, "")
@@ -282,6 +283,7 @@ Module MConnJSON
             Return TRes
         Catch ex As Exception
             MsgBox(MErrorCode.ShowError(Err.Description))
+            If NumericResult Then Return "0"
         End Try
     End Function
 
@@ -386,7 +388,7 @@ Module MConnJSON
         For I = 1 To ColPrm.Length - 1
             Csv = Csv & ColPrm(I)
             If Not ValPrm(I) = "GETLASTINDEX" Then
-                TValPrm = TValPrm & "'" & ValPrm(I).Replace("'", "\'") & "'"
+                TValPrm = TValPrm & "'" & ValPrm(I).Replace("\", "\\").Replace("'", "\'") & "'"
             Else
                 TValPrm = TValPrm & "last_insert_id()"
             End If

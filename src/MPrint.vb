@@ -6,7 +6,7 @@ Module MPrint
             Dim reader As StreamReader
             Dim line As String
 
-            reader = New StreamReader("printer.bin", False)
+            reader = New StreamReader(Application.StartupPath & "/printer.bin", False)
             line = reader.ReadLine()
             myArray(1) = ""
 
@@ -14,6 +14,7 @@ Module MPrint
                 line = reader.ReadLine()
                 myArray(i) = line
             Next
+            reader.Close()
             VarPrinter = myArray(1)
             VarPaper = myArray(2)
             If VarPrinter = "" Or IsNothing(VarPrinter) Then

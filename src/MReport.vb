@@ -18,9 +18,9 @@ Module MReport
                 For i = 0 To dt.Rows.Count - 1
                     For j = 0 To dt.Columns.Count - 1
                         If Not j = dt.Columns.Count - 1 Then
-                            Sw.Write(dt.Rows(i)(j).ToString & ",")
+                            Sw.Write("""" & dt.Rows(i)(j).ToString.Replace("""", """""") & """" & ",")
                         Else
-                            Sw.Write(dt.Rows(i)(j).ToString & System.Environment.NewLine)
+                            Sw.Write("""" & dt.Rows(i)(j).ToString.Replace("""", """""") & """" & System.Environment.NewLine)
                         End If
                     Next
 
@@ -29,7 +29,7 @@ Module MReport
             Sw.Close()
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -60,7 +60,7 @@ Module MReport
             End If
             objRep.Export(objExpOpt)
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 

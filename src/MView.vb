@@ -261,7 +261,6 @@ Module MView
             If TypeOf i Is Panel Then
                 For Each k As Control In i.Controls
                     k.ForeColor = lbfcolor
-                    k.ForeColor = lbbcolor
                     If TypeOf k Is GroupBox Then
                         k.BackColor = lbbcolor
                         k.ForeColor = lbfcolor

@@ -8,7 +8,6 @@ Imports System.IO
 Imports System.Net
 Imports System.Text
 Imports System.Text.Json
-Imports System.Text.RegularExpressions
 Imports MySqlConnector
 
 Module Program
@@ -68,11 +67,9 @@ Module Program
         ctx.Response.Close()
     End Sub
 
-    ''' <summary>The SQL of a special body, [{"query":"SQL;"}], as the client wrote it.</summary>
+    ''' <summary>The SQL of a special body, [{"query":"SQL;"}].</summary>
     Private Function ClientSql(body As String) As String
-        Dim m As Match = Regex.Match(body, "^\s*\[\s*\{\s*""query""\s*:\s*""(.*)""\s*\}\s*\]\s*$", RegexOptions.Singleline)
-        If Not m.Success Then Throw New ArgumentException("No query in the request")
-        Return m.Groups(1).Value.TrimEnd(" "c, ";"c, vbCr(0), vbLf(0), vbTab(0))
+        Return JsonDocument.Parse(body).RootElement(0).GetProperty("query").GetString().TrimEnd(" "c, ";"c, vbCr(0), vbLf(0), vbTab(0))
     End Function
 
     ''' <summary>Runs SQL and gives its rows with every value as text; a repeated column name keeps

@@ -166,10 +166,9 @@ Namespace Telerik.WinControls.UI
             Next
         End Sub
 
-        ''' <summary>What a click on a page's close mark does: the page is selected, PageRemoving is
-        ''' raised, and the page is removed unless a handler cancels.</summary>
+        ''' <summary>What a click on a page's close mark does: PageRemoving is raised for that page
+        ''' (the selection does not change), and the page is removed unless a handler cancels.</summary>
         Public Sub ClosePage(ByVal page As RadPageViewPage)
-            SelectedTab = page
             Dim args As New RadPageViewCancelEventArgs(page)
             RaiseEvent PageRemoving(Me, args)
             If Not args.Cancel Then TabPages.Remove(page)
