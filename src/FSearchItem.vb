@@ -122,13 +122,10 @@ Public Class FSearchItem
     End Sub
 
     Private Sub DGV1_KeyDown(sender As Object, e As KeyEventArgs) Handles DGV1.KeyDown
-        ' Enter picks the highlighted row (below), so the grid must not move down first.
-        If e.KeyCode = Keys.Enter Then e.Handled = True
-    End Sub
-
-    Private Sub DGV1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles DGV1.KeyPress
-        If e.KeyChar = ChrW(Keys.Enter) Then
+        ' Enter picks the highlighted row here, before the grid's own Enter moves it down a row.
+        If e.KeyCode = Keys.Enter Then
             SelectData(VarSearchItem)
+            e.SuppressKeyPress = True
         End If
     End Sub
 

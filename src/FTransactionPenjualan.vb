@@ -1090,13 +1090,16 @@ Public Class FTransactionPenjualan
                 querytubetake = MConnJSON.JsonSpecialScalar("select tubecatprefix from t_tubecategory where tubecatid = '" & SqlText(VRowItemID) & "';", False)
 
                 Dim EditTubeArray(Val(DGV2.Rows.Count) - 1, 5) As String
+                ' This row's cylinders fill the array from the top; NTube counts them.
+                Dim NTube As Integer = 0
                 For i As Integer = 0 To DGV2.Rows.Count - 1
                     If DGV2.Rows(i).Cells("tubecatidb").Value.ToString = VRowItemID Then
-                        EditTubeArray(i, 1) = DGV2.Rows(i).Cells("tubeidb").Value
-                        EditTubeArray(i, 2) = DGV2.Rows(i).Cells("tubeserialb").Value
-                        EditTubeArray(i, 3) = DGV2.Rows(i).Cells("tubeownernameb").Value
-                        EditTubeArray(i, 4) = DGV2.Rows(i).Cells("tubecatidb").Value
-                        EditTubeArray(i, 5) = DGV2.Rows(i).Cells("tubecatnameb").Value
+                        EditTubeArray(NTube, 1) = DGV2.Rows(i).Cells("tubeidb").Value
+                        EditTubeArray(NTube, 2) = DGV2.Rows(i).Cells("tubeserialb").Value
+                        EditTubeArray(NTube, 3) = DGV2.Rows(i).Cells("tubeownernameb").Value
+                        EditTubeArray(NTube, 4) = DGV2.Rows(i).Cells("tubecatidb").Value
+                        EditTubeArray(NTube, 5) = DGV2.Rows(i).Cells("tubecatnameb").Value
+                        NTube += 1
                     End If
                 Next
 
@@ -1105,7 +1108,7 @@ Public Class FTransactionPenjualan
 
                 Dim TubeOldCount As Integer
                 Dim TubeMR As Integer
-                TubeOldCount = DGV2.Rows.Count
+                TubeOldCount = NTube
                 TubeMR = tbtotaltubemr.Text
 
                 SetEditClosePrm("")

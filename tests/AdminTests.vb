@@ -23,10 +23,10 @@ Public Class AdminTests
         f.btnlogin.PerformClick()
         Assert.Equal("new", Scalar("select userpwd from u_user where username = 'pw" & Id & "'"))
         f.tboldpwd.Text = "new"
-        f.tbnewpwd.Text = "newer"
-        f.tbconfirmpwd.Text = "newer"
+        f.tbnewpwd.Text = "newer\"
+        f.tbconfirmpwd.Text = "newer\"
         f.btnlogin.PerformClick()
-        Assert.Equal("newer", Scalar("select userpwd from u_user where username = 'pw" & Id & "'"))
+        Assert.Equal("newer\", Scalar("select userpwd from u_user where username = 'pw" & Id & "'"))
     End Sub
 
     <Fact>
@@ -40,7 +40,7 @@ Public Class AdminTests
         u.BtnAdd.PerformClick()
         Assert.Contains("Isi UserName", D.Seen)
         u.tbnama.Text = "new" & Id
-        u.tbpwd.Text = "pwd"
+        u.tbpwd.Text = "pwd\"
         u.cbmastercustomer.Checked = True
         u.cbreportpiutang.Checked = True
         u.BtnAdd.PerformClick()
@@ -62,7 +62,7 @@ Public Class AdminTests
         ClickCell(u.DGV1, 0, "ColSel")
         D.Confirm = False
         u.BtnResetPWD.PerformClick()
-        Assert.Equal("pwd", Scalar("select userpwd from u_user where username = 'new" & Id & "'"))
+        Assert.Equal("pwd\", Scalar("select userpwd from u_user where username = 'new" & Id & "'"))
         D.Confirm = True
         u.BtnResetPWD.PerformClick()
         Assert.Equal("new" & Id, Scalar("select userpwd from u_user where username = 'new" & Id & "'"))

@@ -1,12 +1,25 @@
+Imports System.IO
+
 Public Class LoginTests
     Inherits UiTest
 
     <Fact>
     Public Sub SeededUserLogsInAndMainWindowOpens()
-        Dim form = LogIn("admin", "admin")
-        Assert.True(form.IsDisposed)
-        Assert.True(Forms.FMain.Visible)
-        Assert.Equal("admin", Forms.FMain.lbusername.Text)
+        ' Started from another folder: the program reads its files beside itself.
+        Dim printer As String = Path.Combine(Application.StartupPath, "printer.bin")
+        Dim folder As String = Environment.CurrentDirectory
+        File.WriteAllLines(printer, {"printer", "Printer" & Id, "A5"})
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Try
+            Dim form = LogIn("admin", "admin")
+            Assert.True(form.IsDisposed)
+            Assert.True(Forms.FMain.Visible)
+            Assert.Equal("admin", Forms.FMain.lbusername.Text)
+            Assert.Equal("Printer" & Id, MVariable.VarPrinter)
+        Finally
+            Environment.CurrentDirectory = folder
+            File.Delete(printer)
+        End Try
     End Sub
 
     <Fact>
@@ -26,8 +39,9 @@ Public Class LoginTests
 
     <Fact>
     Public Sub AdminPasswordOpensTheConsole()
-        LogIn("bbsadmin", "admin123")
+        Dim form = LogIn("bbsadmin", "admin123")
         Assert.True(Forms.FXMainAdmin.Visible)
         Assert.False(Forms.FMain.Visible)
+        Assert.Equal("", form.lbinfo.Text)
     End Sub
 End Class

@@ -33,13 +33,17 @@ Public Class MainWindowTests
         Assert.Equal("MASTER - CUSTOMER", m.PVMain.SelectedPage.Text)
 
         Dim customer As Form = Forms.FMasterCustomer
-        m.PVMain.ClosePage(m.PVMain.SelectedPage)
-        Assert.Equal(2, m.PVMain.Pages.Count)
-        Assert.True(customer.IsDisposed OrElse Not customer.Visible)
-
+        Dim items As Form = Forms.FMasterItems
+        Dim page = Function(text As String) Enumerable.Range(0, m.PVMain.Pages.Count).Select(Function(i) m.PVMain.Pages(i)).Single(Function(p) p.Text = text)
+        m.PVMain.ClosePage(page("MASTER - ITEMS"))
+        Assert.True(items.IsDisposed OrElse Not items.Visible)
+        Assert.True(customer.Visible)
         m.PVMain.ClosePage(m.PVMain.Pages(0))
         Assert.Equal("PVInfo", m.PVMain.Pages(0).Name)
         Assert.Equal("INFORMASI", m.PVMain.Pages(0).Text)
-        Assert.Equal(2, m.PVMain.Pages.Count)
+        Assert.True(customer.Visible)
+        m.PVMain.ClosePage(page("MASTER - CUSTOMER"))
+        Assert.Equal(1, m.PVMain.Pages.Count)
+        Assert.True(customer.IsDisposed OrElse Not customer.Visible)
     End Sub
 End Class

@@ -83,17 +83,17 @@ Public Class MasterTests
         Dim f = Forms.FMasterItems
         f.BtnSave.PerformClick()
         Assert.Contains("Isi Nama Items", D.Seen)
-        f.tbitemname.Text = "Oxy" & Id
+        f.tbitemname.Text = "Oxy""" & Id
         f.tbprefix.Text = "OX"
         f.tbmetric.Text = "M3"
         f.rbtubeyes.Checked = True
         f.BtnSave.PerformClick()
         Assert.Contains("Items Disimpan", D.Seen)
-        f.tbsearch.Text = "Oxy" & Id
+        f.tbsearch.Text = "Oxy""" & Id
         f.BtnSearch.PerformClick()
         Assert.Equal("Ya", f.DGV1.Rows(0).Cells("hastube").Value)
 
-        f.tbitemname.Text = "Oxy" & Id
+        f.tbitemname.Text = "Oxy""" & Id
         f.BtnSave.PerformClick()
         Assert.Contains("Nama Items sudah tersimpan", D.Seen)
 
@@ -116,7 +116,7 @@ Public Class MasterTests
 
     <Fact>
     Public Sub CylinderIsAddedAtTheDepotEditedAndDeleted()
-        Sql("insert into t_tubecategory (tubecatname, tubecatprefix, hastube) values ('Gas" & Id & "', 'G" & Id & "', 'T')")
+        Sql("insert into t_tubecategory (tubecatname, tubecatprefix, hastube) values ('Gas" & Id & "', 'G" & Id & "', 'T'), ('Gas" & Id & "B', 'H" & Id & "', 'T')")
         Sql("insert into a_customer (custname) values ('Owner " & Id & "')")
         Dim m = Main()
         m.MSMasterTube.PerformClick()
@@ -126,7 +126,8 @@ Public Class MasterTests
                              Dim s As FSearchItem = dlg
                              s.tbsearch.Text = "Gas" & Id
                              s.BtnSearch.PerformClick()
-                             ClickCell(s.DGV1, 0, "ColSel")
+                             s.DGV1.CurrentCell = s.DGV1.Rows(0).Cells("itemname")
+                             PressEnter(s.DGV1)
                          ElseIf TypeOf dlg Is FSearchCustomer Then
                              Dim s As FSearchCustomer = dlg
                              s.tbsearch.Text = "Owner " & Id
@@ -142,6 +143,9 @@ Public Class MasterTests
         Assert.Equal("G" & Id, f.tbitemprefix.Text)
         f.BtnOwnPick.PerformClick()
         Assert.Equal("Owner " & Id, f.tbownname.Text)
+        f.BtnSave.PerformClick()
+        Assert.Contains("Isi Nomor Tabung", D.Seen)
+        Assert.Equal("0", Scalar("select count(*) from t_tubelist where tubeserial = 'G" & Id & "'"))
         f.tbtubeserial.Text = "0001"
         f.BtnSave.PerformClick()
         Assert.Contains("Tabung Disimpan", D.Seen)

@@ -75,7 +75,9 @@ Public Class ReportTests
         m.MSRepTabungOwner.PerformClick()
         Dim o = Forms.FReportTabungOwner
         PickCustomer(o.BtnCustSearchA, "RCust" & Id)
+        Clipboard.SetText("mine" & Id)
         o.BtnRepA.PerformClick()
+        Assert.Equal("mine" & Id, Clipboard.GetText())
         Assert.Contains("RS" & Id & " | RCust" & Id, Shown(o.CRV1))
         Assert.DoesNotContain("RD" & Id, Shown(o.CRV1))
     End Sub

@@ -72,6 +72,7 @@ Public Class RuleTests
         f.tbmjenis.Text = "2"
         Assert.Equal("500", f.tbqty.Text)
         f.tbhasil.Text = "0.3"
+        Assert.Equal("300", f.tbqty.Text)
         f.tbta.Text = "1600"
         Assert.Equal("330", f.tbqty.Text)
         Dim sale = Forms.FTransactionPenjualan

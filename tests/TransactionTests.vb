@@ -53,6 +53,9 @@ Public Class TransactionTests
         D.OnDialog = Sub(dlg)
                          If TypeOf dlg Is FTransactionPenjualanInsertQty Then
                              Dim q As FTransactionPenjualanInsertQty = dlg
+                             q.tbqty.Text = ""
+                             q.BtnSearch.PerformClick()
+                             Assert.False(q.IsDisposed)
                              q.tbqty.Text = "2"
                              q.BtnSearch.PerformClick()
                          ElseIf TypeOf dlg Is FSearchItem Then
@@ -120,6 +123,58 @@ Public Class TransactionTests
         Assert.Contains(Prefix & "0001, " & Prefix & "0002", invoice)
         Dim note As String = File.ReadAllText(files.First(Function(p) Path.GetFileName(p).StartsWith("CRSJ") AndAlso File.ReadAllText(p).Contains(Cust)))
         Assert.Contains("2 BBS + 0 MR", note)
+    End Sub
+
+    <Fact>
+    Public Sub CartRowsAreEditedAndACylinderOfAnotherCategoryIsScanned()
+        Sql("insert into t_tubelist (tubeserial, tubecatid, tubecatname, tubeownerid, tubeownername) select '" & Prefix & "0003', tubecatid, tubecatname, '1', '" & Cust & "' from t_tubecategory where tubecatname = 'Tube" & Id & "'")
+        Sql("insert into t_tubecategory (tubecatname, tubecatprefix, tubecatmetric, hastube) values ('Tube2" & Id & "', 'Y" & Id & "', 'BTL', 'T')")
+        Sql("insert into t_tubeprice (pricecatid, pricecatname, tubecatid, tubecatname, tubeprice) select pcid_first, pcname_first, (select tubecatid from t_tubecategory where tubecatname = 'Tube2" & Id & "'), 'Tube2" & Id & "', 1000 from a_customer where custname = '" & Cust & "'")
+        Sql("insert into t_tubelist (tubeserial, tubecatid, tubecatname, tubeownerid, tubeownername) select 'Y" & Id & "0001', tubecatid, tubecatname, '0', 'FENSAREX' from t_tubecategory where tubecatname = 'Tube2" & Id & "'")
+        Sql("insert into t_tubeposition (tubeid, tubeserial, lastposition_id, lastposition_name) select tubeid, tubeserial, '0', 'FENSAREX' from t_tubelist where tubeserial in ('" & Prefix & "0003', 'Y" & Id & "0001')")
+        Dim m = Main()
+        m.MSTransaksiPenjualan.PerformClick()
+        Dim f = Forms.FTransactionPenjualan
+        Dim qty As String = "2"
+        Dim prefixSeen As String = Nothing
+        D.OnDialog = Sub(dlg)
+                         If TypeOf dlg Is FTransactionPenjualanInsertQty Then
+                             Dim q As FTransactionPenjualanInsertQty = dlg
+                             q.tbqty.Text = qty
+                             q.BtnSearch.PerformClick()
+                         ElseIf prefixSeen Is Nothing Then
+                             Dim t As FTransactionPenjualanTabung = dlg
+                             prefixSeen = t.tbtubeprefix.Text
+                             t.tbtubeserial.Text = "0003"
+                             PressEnter(t.tbtubeserial)
+                             t.BtnSearch.PerformClick()
+                         Else
+                             prefixSeen = CType(dlg, FTransactionPenjualanTabung).tbtubeprefix.Text
+                             dlg.Close()
+                         End If
+                     End Sub
+        f.tbcustname.Text = Cust
+        f.BtnCustomerPick.PerformClick()
+        f.tbsearch.Text = "Plain" & Id
+        PressEnter(f.tbsearch)
+        qty = "2.5"
+        ClickCell(f.DGV1, 0, "ColEdit")
+        Assert.Equal("2.5", f.DGV1.Rows(0).Cells("itemqty").Value.ToString())
+        Assert.Equal("2,500", f.DGV1.Rows(0).Cells("itemsubtotal").Value)
+
+        f.tbsearch.Text = "Tube" & Id
+        PressEnter(f.tbsearch)
+        Assert.Equal("1", f.tbtotaltubemr.Text)
+        f.cbtubeprefix.Text = "Y" & Id
+        f.tbtubeserial.Text = "1"
+        PressEnter(f.tbtubeserial)
+        Assert.DoesNotContain("Tabung MR Salah QTY***", D.Seen)
+        Assert.Equal("1", f.tbtotaltubemr.Text)
+        Assert.Equal("1", f.tbtotaltubebbs.Text)
+
+        prefixSeen = ""
+        ClickCell(f.DGV1, RowOf(f.DGV1, "itemname", "Tube" & Id), "ColEdit")
+        Assert.Equal(Prefix, prefixSeen)
     End Sub
 
     <Fact>
@@ -258,5 +313,9 @@ Public Class TransactionTests
         Assert.Contains("Input / Jual / Masuk (Kembali) / Mutasi / Afkir", moves)
         Assert.Matches("AF/\d{4}/\d{5}", moves)
         Assert.Equal(2, moves.Split({vbLf}, StringSplitOptions.None).Count(Function(l) l.Contains(" | " & Prefix & "0002 | ")))
+        rep.tbtubeA.Text = ""
+        rep.BtnRepA.PerformClick()
+        Assert.Contains(" | " & Prefix & "0001 | ", Shown(rep.CRV1))
+        Assert.Contains(" | " & Prefix & "0002 | ", Shown(rep.CRV1))
     End Sub
 End Class

@@ -128,9 +128,12 @@ Public Module Ui
         GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(grid.Columns(column).Index, row)})
     End Sub
 
-    ''' <summary>Enter pressed in a box.</summary>
+    ''' <summary>Enter pressed in a control: the key goes down, then its character follows unless
+    ''' the key-down handler suppressed it.</summary>
     Public Sub PressEnter(box As Control)
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {New KeyPressEventArgs(ChrW(13))})
+        Dim down As New KeyEventArgs(Keys.Enter)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {down})
+        If Not down.SuppressKeyPress Then GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {New KeyPressEventArgs(ChrW(13))})
     End Sub
 
     ''' <summary>The row of a grid whose cell in the column holds the text, or -1.</summary>
