@@ -4,7 +4,8 @@ Imports System.Reflection
 ''' Answers the program's modal dialogs from a timer on the test's own thread, as a user would:
 ''' messages are acknowledged and their text kept in Seen, confirmations answered as Confirm says,
 ''' and any other dialog handed to OnDialog (closed when that is not set). The answer is posted
-''' to the dialog, so a dialog it opens in turn is answered too.
+''' to the dialog, so a dialog it opens in turn is answered too. An exception that reaches the
+''' program's message loop is kept in Failure too.
 ''' </summary>
 Public Class Dialogs
     Implements IDisposable
@@ -18,7 +19,12 @@ Public Class Dialogs
 
     Public Sub New()
         AddHandler Clock.Tick, AddressOf Answer
+        AddHandler Application.ThreadException, AddressOf Caught
         Clock.Start()
+    End Sub
+
+    Private Sub Caught(sender As Object, e As Threading.ThreadExceptionEventArgs)
+        If Failure Is Nothing Then Failure = e.Exception
     End Sub
 
     Private Sub Answer(sender As Object, e As EventArgs)
@@ -53,6 +59,7 @@ Public Class Dialogs
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler Application.ThreadException, AddressOf Caught
         Clock.Dispose()
     End Sub
 End Class
@@ -108,7 +115,7 @@ Public MustInherit Class UiTest
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
-        If D.Failure IsNot Nothing Then Throw New Exception("A dialog's answer failed", D.Failure)
+        If D.Failure IsNot Nothing Then Throw New Exception("The program or a dialog's answer failed", D.Failure)
     End Sub
 End Class
 
