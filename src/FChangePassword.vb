@@ -6,7 +6,7 @@ Imports Telerik.WinControls.Data
 Public Class FChangePassword
 
 
-    Private Sub RadForm1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FChangePassword_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     End Sub
 
     Private Sub lbexit_Click(sender As Object, e As EventArgs)
@@ -46,7 +46,7 @@ Public Class FChangePassword
 
     End Sub
 
-    Private Sub tbpwd_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbnewpwd.KeyPress
+    Private Sub tbnewpwd_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbnewpwd.KeyPress
 
     End Sub
 

@@ -15,7 +15,7 @@ Public Class FLogin
         End If
         '' 3. kalau internet sama atau internet hidup dan localver lebih besar dari myver -> jangan tampilkan apapun
     End Sub
-    Private Sub RadForm1_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FLogin_Load(sender As Object, e As EventArgs) Handles Me.Load
         '' engine market
         Dim veng As String = ""
         If My.Computer.FileSystem.FileExists(Application.StartupPath + "/fensarex.txt") = False Then

@@ -322,14 +322,14 @@ Public Class FMain
 
     End Sub
 
-    Private Sub MSMasterStation_Click(sender As Object, e As EventArgs) Handles MSMasterPriceCat.Click
+    Private Sub MSMasterPriceCat_Click(sender As Object, e As EventArgs) Handles MSMasterPriceCat.Click
         CreatedForm("NMasterPriceCat", "MASTER - KATEGORI HARGA")
     End Sub
-    Private Sub CMSMasterCustomer_Click(sender As Object, e As EventArgs) Handles MSMasterCustomer.Click
+    Private Sub MSMasterCustomer_Click(sender As Object, e As EventArgs) Handles MSMasterCustomer.Click
         CreatedForm("NMasterCustomer", "MASTER - CUSTOMER")
     End Sub
 
-    Private Sub MSMasterTabung_Click(sender As Object, e As EventArgs) Handles MSMasterTube.Click
+    Private Sub MSMasterTube_Click(sender As Object, e As EventArgs) Handles MSMasterTube.Click
         CreatedForm("NMasterTube", "MASTER - TABUNG")
     End Sub
 
@@ -349,7 +349,7 @@ Public Class FMain
         CreatedForm("NTransactionPrint", "TRANSAKSI - PRINT")
     End Sub
 
-    Private Sub MSTubeReturn_Click(sender As Object, e As EventArgs) Handles MSTabungMasuk.Click
+    Private Sub MSTabungMasuk_Click(sender As Object, e As EventArgs) Handles MSTabungMasuk.Click
         CreatedForm("NTubeReturn", "TABUNG - MASUK")
     End Sub
 
@@ -361,7 +361,7 @@ Public Class FMain
         CreatedForm("NTubeAfkir", "TABUNG - AFKIR")
     End Sub
 
-    Private Sub MSReportHarga_Click(sender As Object, e As EventArgs) Handles MSRepHarga.Click
+    Private Sub MSRepHarga_Click(sender As Object, e As EventArgs) Handles MSRepHarga.Click
         CreatedForm("NReportHarga", "REPORT - HARGA")
     End Sub
 

@@ -57,7 +57,7 @@ Public Class FMasterCustomer
             e.Handled = True
         End If
     End Sub
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FMasterCustomer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MView.FormView(Me)
         PreformatDGVA()
         MView.DGVView(DGV1, DGV1, DGV1, DGV1)

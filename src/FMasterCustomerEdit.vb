@@ -74,7 +74,7 @@ Public Class FMasterCustomerEdit
 
         End If
     End Sub
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FMasterCustomerEdit_Load(sender As Object, e As EventArgs) Handles Me.Load
 
     End Sub
 

@@ -128,7 +128,7 @@ Public Class FMasterItems
         End If
     End Sub
 
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FMasterItems_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Call MView.FormView(Me)
         PreformatDGVA()
         Call MView.DGVView(DGV1, DGV1, DGV1, DGV1)

@@ -46,7 +46,7 @@ Public Class FMasterItemsEdit
         SavedData(1) = VTUBECATID
         SavedData(2) = dt.Rows(0)("tubecatname")
     End Sub
-    Private Sub FMasterPriceCat_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FMasterItemsEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -127,7 +127,7 @@ Public Class FMasterTube
         End If
     End Sub
 
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FMasterTube_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MView.FormView(Me)
         ' Columns must exist before anything writes cells by name. The grid stays empty until the
         ' first search.

@@ -22,7 +22,7 @@ Public Class FMasterTubeEdit
             SavedData(2) = dtM.Rows(0).Item("tubeserial").ToString
         End If
     End Sub
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FMasterTubeEdit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
     Sub SetDataItem(ByVal VItemID As String, ByVal VItemName As String)

@@ -143,7 +143,7 @@ Public Class FMasterTubePrice
     ''' The grid columns must exist before DGVView and row filling. The item starts empty so every
     ''' item of the default category is shown.
     ''' </summary>
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FMasterTubePrice_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MView.FormView(Me)
         PreformatDGVA()
         MView.DGVView(DGV1, DGV1, DGV1, DGV1)

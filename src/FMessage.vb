@@ -1,5 +1,5 @@
 Public Class FMessage
-    Private Sub FConfirmation_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FMessage_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     End Sub
 
     ''' <summary>

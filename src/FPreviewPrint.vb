@@ -41,7 +41,7 @@ Public Class FPreviewPrint
     ''' VarPrint must be exactly "INVOICE" or "SJ" before the form is shown. Any other value leaves
     ''' the viewer empty.
     ''' </summary>
-    Private Sub FMasterPriceCat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FPreviewPrint_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If VarPrint = "INVOICE" Then
             PrintPreviewInvoice()
         End If

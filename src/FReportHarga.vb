@@ -57,7 +57,7 @@ Public Class FReportHarga
         tbcustB.Text = CustDataB(2)
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnCustSearchB.Click
+    Private Sub BtnCustSearchB_Click(sender As Object, e As EventArgs) Handles BtnCustSearchB.Click
         Dim FSrc As New FSearchCustomer
         MVariable.VarSearchCust = "ReportHargaB"
         FSrc.ShowDialog()

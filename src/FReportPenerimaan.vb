@@ -103,7 +103,7 @@ Public Class FReportPenerimaan
 
     End Sub
 
-    Private Sub FReportHarga_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FReportPenerimaan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CRV1.Width = WidthRes - 320
         CRV1.Height = HeightRes - 250
 

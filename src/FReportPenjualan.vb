@@ -120,7 +120,7 @@ Public Class FReportPenjualan
 
     End Sub
 
-    Private Sub FReportHarga_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FReportPenjualan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CRV1.Width = WidthRes - 320
         CRV1.Height = HeightRes - 250
     End Sub

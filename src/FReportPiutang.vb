@@ -77,7 +77,7 @@ Public Class FReportPiutang
 
     End Sub
 
-    Private Sub FReportHarga_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FReportPiutang_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CRV1.Width = MVariable.WidthRes - 320
         CRV1.Height = MVariable.HeightRes - 250
     End Sub

@@ -42,7 +42,7 @@ Public Class FReportTabung
     End Sub
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCustSearchB.Click
+    Private Sub BtnCustSearchB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCustSearchB.Click
         Dim FSD As New FSearchCustomer
         MVariable.VarSearchCust = "ReportTabungB"
         FSD.ShowDialog()
@@ -115,7 +115,7 @@ Public Class FReportTabung
 
     End Sub
 
-    Private Sub FReportHarga_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FReportTabung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The viewer is sized from the stored screen resolution minus fixed margins.
         CRV1.Width = MVariable.WidthRes - 320
         CRV1.Height = MVariable.HeightRes - 250
@@ -200,11 +200,11 @@ Public Class FReportTabung
 #End Region
 
 #Region "BORONG"
-    Private Sub BtnRepB_Click(sender As Object, e As EventArgs) Handles BtnRepCustB.Click
+    Private Sub BtnRepCustB_Click(sender As Object, e As EventArgs) Handles BtnRepCustB.Click
         GetReportTubeB("Customer")
     End Sub
 
-    Private Sub BtnPCClearA_Click(sender As Object, e As EventArgs) Handles BtnClearItemB.Click
+    Private Sub BtnClearItemB_Click(sender As Object, e As EventArgs) Handles BtnClearItemB.Click
         SetDataItemB("", "")
     End Sub
 

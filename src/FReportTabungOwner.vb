@@ -53,7 +53,7 @@ Public Class FReportTabungOwner
 
     End Sub
 
-    Private Sub FReportHarga_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FReportTabungOwner_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.CRV1.Width = WidthRes - 320
         Me.CRV1.Height = HeightRes - 250
     End Sub

@@ -54,7 +54,7 @@ Public Class FSearchCustomer
         GetSave_Cust(tbsearch.Text)
     End Sub
 
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FSearchCustomer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FormView(Me)
         ' Columns must exist before the first search, since rows are filled by column name.
         PreformatDGVA()

@@ -41,7 +41,7 @@ Public Class FSearchItem
     Private Sub BtnSearch_Click(sender As Object, e As EventArgs) Handles BtnSearch.Click
         GetSave_Item(tbsearch.Text)
     End Sub
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FSearchItem_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FormView(Me)
         PreformatDGVA()
         DGVView(DGV1, DGV1, DGV1, DGV1)

@@ -48,7 +48,7 @@ Public Class FSearchPriceCat
         GetSave_PriceCategory(tbsearch.Text)
     End Sub
 
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FSearchPriceCat_Load(sender As Object, e As EventArgs) Handles Me.Load
 
 
         Call MView.FormView(Me)

@@ -18,12 +18,12 @@ Public Class FTransactionChooseAction
     ''' <summary>
     ''' Any text set by GetItemLabel before loading is replaced by the customer name.
     ''' </summary>
-    Private Sub FMasterPriceCat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FTransactionChooseAction_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FormView(Me)
         lbremarks.Text = TransData(2)
     End Sub
 
-    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintInvoice.Click
+    Private Sub BtnPrintInvoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrintInvoice.Click
         PrintInvoice(TransData(1), "PRINT")
     End Sub
 

@@ -54,7 +54,7 @@ Public Class FTransactionPayment
 #End Region
 
 #Region "Feature"
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTransactionPayment_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MView.FormView(Me)
         PreformatDGVA()
         MView.DGVView(DGV1, DGV1, DGV1, DGV1)

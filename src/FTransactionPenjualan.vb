@@ -667,7 +667,7 @@ Public Class FTransactionPenjualan
 
     End Sub
 
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTransactionPenjualan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MView.FormView(Me)
         PreformatDGVA()
         PreformatDGVB()

@@ -24,7 +24,7 @@ Public Class FTransactionPenjualanFormula
         End Set
     End Property
 
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTransactionPenjualanFormula_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MView.FormView(Me)
         tbmjenis.Text = MJenis
         tbta.Text = "0"

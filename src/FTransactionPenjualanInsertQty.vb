@@ -1,11 +1,11 @@
 Public Class FTransactionPenjualanInsertQty
 
-    Private Sub FTransactionPenjualanFormula_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FTransactionPenjualanInsertQty_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
     End Sub
     Public Sub GetItemLabel(VItemName As String)
         lbitem.Text = VItemName
     End Sub
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTransactionPenjualanInsertQty_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MView.FormView(Me)
         tbqty.Focus()
     End Sub

@@ -55,7 +55,7 @@ Public Class FTransactionPenjualanTabung
         DGV2.Columns("tubeownernameb").Width = 70
         DGV2.Columns("colDelb").Width = 30
     End Sub
-    Private Sub FTransactionPenjualanFormula_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FTransactionPenjualanTabung_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
     End Sub
     ''' <summary>
@@ -171,7 +171,7 @@ Public Class FTransactionPenjualanTabung
             tbtotalnonbbs.Text = VOldQtyMR
         End If
     End Sub
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTransactionPenjualanTabung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MView.FormView(Me)
         'CONFIG DGV
         If DGV1.Columns.Count = 0 Then PreformatDGVA()

@@ -56,7 +56,7 @@ Public Class FTransactionPrint
         GetSave_Transaction(Format(DTP1.Value, "yyyy-MM-dd").ToString)
     End Sub
 
-    Private Sub FMasterPriceCat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTransactionPrint_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FormView(Me)
         PreformatDGVA()
         DGVView(DGV1, DGV1, DGV1, DGV1)

@@ -60,7 +60,7 @@ Public Class FTubeAfkir
         End If
 
     End Sub
-    Private Sub FTubeMove_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTubeAfkir_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FormView(Me)
         PreformatDGVA()
         DGVView(DGV1, DGV1, DGV1, DGV1)
@@ -201,7 +201,7 @@ Public Class FTubeAfkir
         End If
     End Sub
 
-    Private Sub BtnSearch_Click(sender As Object, e As EventArgs) Handles BtnOK.Click
+    Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles BtnOK.Click
         ' An empty batch is never sent.
         If DGV1.Rows.Count = 0 Then
             SMessage("Pilih Tabung")

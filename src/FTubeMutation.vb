@@ -81,7 +81,7 @@ Public Class FTubeMutation
             cbprefix.SelectedIndex = -1
         End If
     End Sub
-    Private Sub FTubeMove_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FTubeMutation_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FormView(Me)
         PreformatDGVA()
         DGVView(DGV1, DGV1, DGV1, DGV1)
@@ -248,7 +248,7 @@ Public Class FTubeMutation
         End If
     End Sub
 
-    Private Sub BtnSearch_Click(sender As Object, e As EventArgs) Handles BtnOK.Click
+    Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles BtnOK.Click
 
         If DGV1.Rows.Count = 0 Then
             SMessage("Pilih Tabung")

@@ -97,7 +97,7 @@ Public Class FTubeReturn
         End If
     End Sub
 
-    Private Sub FMasterPriceCat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FTubeReturn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FormView(Me)
         PreformatDGVA()
@@ -316,7 +316,7 @@ Public Class FTubeReturn
 
 
     End Sub
-    Private Sub BtnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
+    Private Sub BtnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOK.Click
         ' Commit the pending tick so the count includes the last click.
         DGV1.CommitEdit(DataGridViewDataErrorContexts.Commit)
 

@@ -204,12 +204,12 @@ Public Class FXMainAdmin
         End Select
         Return CF
     End Function
-    Private Sub FXMainOffice_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FXMainAdmin_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Ending here also closes every other form and the background loop, which would otherwise
         ' keep the process running.
         Application.Exit()
     End Sub
-    Private Sub FXMainOffice_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub FXMainAdmin_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         Try
             CreatedTreeView()
             ' The tree must be built first, and the page view then opens the user tab straight

@@ -317,7 +317,7 @@ Public Class FXUserManage
 
     End Sub
 
-    Private Sub RadButton1_Click(sender As Object, e As EventArgs) Handles BtnResetPWD.Click
+    Private Sub BtnResetPWD_Click(sender As Object, e As EventArgs) Handles BtnResetPWD.Click
         If EditID = "0" Or EditID = "" Then
             SMessage("User Belum Dipilih")
         Else
