@@ -28,10 +28,8 @@ Public Class FMain
         PVMain.ViewElement.ContentArea.BorderBoxStyle = BorderBoxStyle.SingleBorder
         PVMain.ViewElement.ContentArea.BorderColor = Color.Gray
 
-        Dim radPageView As RadPageViewStripElement = New RadPageViewStripElement()
-
         ' The cast holds only while PVMain uses the strip view mode.
-        radPageView = PVMain.ViewElement
+        Dim radPageView As RadPageViewStripElement = PVMain.ViewElement
         radPageView.Items(0).NumberOfColors = 1
         radPageView.Items(0).BackColor = MView.SubColor
         radPageView.Items(0).ForeColor = MView.MainColor
@@ -118,10 +116,9 @@ Public Class FMain
     ''' Reads store settings from y_misc. Keys are compared in lower case, a later row with the same
     ''' key overwrites an earlier one, and a missing key leaves its variable unchanged.
     ''' </summary>
-    Sub GEtDataVariable()
+    Sub GetDataVariable()
         Dim DtVariable As New DataTable
-        Dim PrmQuery As String = "select * from y_misc"
-        MConnJSON.JsonSpecial(PrmQuery, DtVariable)
+        MConnJSON.JsonSpecial("select * from y_misc", DtVariable)
         For i As Integer = 0 To DtVariable.Rows.Count - 1
             If DtVariable.Rows(i)("miscname").ToString.ToLower = "z_companyname" Then
                 VarNamaToko = DtVariable.Rows(i)("miscval")
@@ -158,7 +155,7 @@ Public Class FMain
 
         getconfigprinter()
         ' Must come before the label below, which shows VarKetToko loaded here.
-        GEtDataVariable()
+        GetDataVariable()
         lbremarks.Text = VarKetToko
         lbusername.Text = VUserName
     End Sub
@@ -180,9 +177,7 @@ Public Class FMain
             ' Any exception from closing the mapped form is swallowed so that removing the tab
             ' still goes ahead.
             Try
-                Dim Frm As Form = New Form
-                Frm = CloseForm(e.Page.Name)
-                Frm.Close()
+                CloseForm(e.Page.Name).Close()
             Catch ex As Exception
 
             End Try
@@ -194,67 +189,67 @@ Public Class FMain
     ''' </summary>
     Sub CreatedForm(PrmForm As String, PrmTag As String)
         Dim OpenForm As New Form
-        Dim PVPage As New Form
+        Dim NewForm As New Form
 
         ' A new instance is built on every call, even when it ends up unused.
         Select Case PrmForm
             Case "NFirstPage"
                 OpenForm = FXFirstPage
-                PVPage = New FXFirstPage
+                NewForm = New FXFirstPage
             Case "NMasterPriceCat"
                 OpenForm = FMasterPriceCat
-                PVPage = New FMasterPriceCat
+                NewForm = New FMasterPriceCat
             Case "NMasterCustomer"
                 OpenForm = FMasterCustomer
-                PVPage = New FMasterCustomer
+                NewForm = New FMasterCustomer
             Case "NMasterTube"
                 OpenForm = FMasterTube
-                PVPage = New FMasterTube
+                NewForm = New FMasterTube
             Case "NMasterItems"
                 OpenForm = FMasterItems
-                PVPage = New FMasterItems
+                NewForm = New FMasterItems
             Case "NMasterTubePrice"
                 OpenForm = FMasterTubePrice
-                PVPage = New FMasterTubePrice
+                NewForm = New FMasterTubePrice
             Case "NTransactionSell"
                 OpenForm = FTransactionPenjualan
-                PVPage = New FTransactionPenjualan
+                NewForm = New FTransactionPenjualan
             Case "NTransactionPrint"
                 OpenForm = FTransactionPrint
-                PVPage = New FTransactionPrint
+                NewForm = New FTransactionPrint
             Case "NTubeReturn"
                 OpenForm = FTubeReturn
-                PVPage = New FTubeReturn
+                NewForm = New FTubeReturn
             Case "NTubeMutation"
                 OpenForm = FTubeMutation
-                PVPage = New FTubeMutation
+                NewForm = New FTubeMutation
             Case "NTubeAfkir"
                 OpenForm = FTubeAfkir
-                PVPage = New FTubeAfkir
+                NewForm = New FTubeAfkir
             Case "NPiutangPelunasan"
                 OpenForm = FTransactionPayment
-                PVPage = New FTransactionPayment
+                NewForm = New FTransactionPayment
             Case "NReportHarga"
                 OpenForm = FReportHarga
-                PVPage = New FReportHarga
+                NewForm = New FReportHarga
             Case "NReportPenjualan"
                 OpenForm = FReportPenjualan
-                PVPage = New FReportPenjualan
+                NewForm = New FReportPenjualan
             Case "NReportPiutang"
                 OpenForm = FReportPiutang
-                PVPage = New FReportPiutang
+                NewForm = New FReportPiutang
             Case "NReportTabung"
                 OpenForm = FReportTabung
-                PVPage = New FReportTabung
+                NewForm = New FReportTabung
             Case "NReportPenerimaan"
                 OpenForm = FReportPenerimaan
-                PVPage = New FReportPenerimaan
+                NewForm = New FReportPenerimaan
             Case "NReportTabungOwner"
                 OpenForm = FReportTabungOwner
-                PVPage = New FReportTabungOwner
+                NewForm = New FReportTabungOwner
             Case "NChangePassword"
                 OpenForm = FChangePassword
-                PVPage = New FChangePassword
+                NewForm = New FChangePassword
         End Select
 
         ' With tag "N/A" the instances above are constructed but no tab is created.
@@ -270,16 +265,13 @@ Public Class FMain
             ' stays selected.
             For i As Integer = 0 To PVMain.Pages.Count - 1
                 If PVMain.Pages.Item(i).Text = PrmTag Then
-                    Dim PVOpen = New RadPageViewPage
-
-                    PVOpen = PVMain.Pages.Item(i)
-                    PVMain.SelectedPage = PVOpen
+                    PVMain.SelectedPage = PVMain.Pages.Item(i)
 
                     Exists = True
                 End If
             Next
             If Exists = False Then
-                OpenForm = PVPage
+                OpenForm = NewForm
             Else
                 Exit Sub
             End If
@@ -310,9 +302,7 @@ Public Class FMain
         ' closed.
         PVMain.SelectedPage.Name = PrmForm
 
-        Dim radPageView As RadPageViewStripElement = New RadPageViewStripElement()
-
-        radPageView = PVMain.ViewElement
+        Dim radPageView As RadPageViewStripElement = PVMain.ViewElement
         ' The page was just appended, so the last strip item is its tab.
         radPageView.Items(radPageView.Items.Count - 1).NumberOfColors = 1
         radPageView.Items(radPageView.Items.Count - 1).BackColor = MView.SubColor

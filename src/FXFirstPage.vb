@@ -1,7 +1,7 @@
 Public Class FXFirstPage
     Private Sub FXFirstPage_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Shared styling runs on Load, after the designer layout already exists.
-        MView.FromStyle(Me)
+        MView.FormStyle(Me)
 
     End Sub
 End Class

@@ -22,7 +22,7 @@ Public Class FXMainAdmin
         End While
     End Sub
     Private Sub lbserver_TextChanged(sender As Object, e As System.EventArgs) Handles lbserver.TextChanged
-        If lbserver.Text.ToString.ToLower = "server online" Then
+        If lbserver.Text.ToLower = "server online" Then
 
         Else
 
@@ -39,7 +39,7 @@ Public Class FXMainAdmin
         End If
     End Sub
     Private Sub lbkoneksi_TextChanged(sender As Object, e As System.EventArgs) Handles lbkoneksi.TextChanged
-        If lbkoneksi.Text.ToString.ToLower = "internet online" Then
+        If lbkoneksi.Text.ToLower = "internet online" Then
 
         Else
 
@@ -85,34 +85,32 @@ Public Class FXMainAdmin
 
     End Sub
     Sub CreatedForm(PrmForm As String, PrmTag As String) '=========== CreatedForm =========
-        Dim FORMX As New Form
-        Dim FORMZ As New Form
+        Dim OpenForm As New Form
+        Dim NewForm As New Form
         Select Case PrmForm
             ' Only "NUser" is mapped. Any other name leaves both variables as blank forms, so a
             ' blank tab would be shown.
             Case "NUser"
-                FORMX = FXUserManage
-                FORMZ = New FXUserManage
+                OpenForm = FXUserManage
+                NewForm = New FXUserManage
         End Select
         ' "N/A" tags open nothing, even for a known form name.
         If PrmTag = "N/A" Then Exit Sub
         ' A created handle means the default instance is already open. If a tab titled PrmTag
         ' exists it is selected and nothing new is built; otherwise a fresh instance fills a new
         ' tab.
-        If FORMX.IsHandleCreated = True Then
-            Dim b As Boolean = False
+        If OpenForm.IsHandleCreated = True Then
+            Dim Exists As Boolean = False
             For tIndex As Integer = 0 To PVMain.Pages.Count - 1
                 If PVMain.Pages(tIndex).Text = PrmTag Then
 
-                    Dim S As New RadPageViewPage
-                    S = PVMain.Pages(tIndex)
-                    PVMain.SelectedPage = S
+                    PVMain.SelectedPage = PVMain.Pages(tIndex)
 
-                    b = True
+                    Exists = True
                 End If
             Next
-            If b = False Then
-                FORMX = FORMZ
+            If Exists = False Then
+                OpenForm = NewForm
             Else
                 Exit Sub
             End If
@@ -129,31 +127,30 @@ Public Class FXMainAdmin
         Page.Controls.Add(panel)
         ' A form must stop being top-level before it can be parented inside the panel; WinForms
         ' rejects adding a top-level form to a container.
-        FORMX.TopLevel = False
-        FORMX.Parent = panel
-        FORMX.WindowState = FormWindowState.Normal
-        FORMX.Dock = DockStyle.Fill
-        FORMX.Visible = True
-        panel.Controls.Add(FORMX)
-        FORMX.Show()
-        FORMX.Activate()
-        MView.FormView(FORMX)
+        OpenForm.TopLevel = False
+        OpenForm.Parent = panel
+        OpenForm.WindowState = FormWindowState.Normal
+        OpenForm.Dock = DockStyle.Fill
+        OpenForm.Visible = True
+        panel.Controls.Add(OpenForm)
+        OpenForm.Show()
+        OpenForm.Activate()
+        MView.FormView(OpenForm)
         PVMain.SelectedPage = Page
         ' The page Name carries the form key so PageRemoving can find the hosted form again
         ' through CloseForm.
         PVMain.SelectedPage.Name = PrmForm
 
-        Dim pvelement As New RadPageViewStripElement
-        pvelement = DirectCast(PVMain.ViewElement, RadPageViewStripElement)
+        Dim pvelement As RadPageViewStripElement = DirectCast(PVMain.ViewElement, RadPageViewStripElement)
         ' The page just added is the last strip item, so only its tab button gets this styling.
         ' The cast assumes PVMain is in strip view mode.
         With pvelement.Items(pvelement.Items.Count - 1)
             ''button
-            DirectCast(pvelement.Items(pvelement.Items.Count - 1), LightVisualElement).NumberOfColors = 1
+            pvelement.Items(pvelement.Items.Count - 1).NumberOfColors = 1
             pvelement.Items(pvelement.Items.Count - 1).BackColor = Color.SkyBlue
             pvelement.Items(pvelement.Items.Count - 1).ForeColor = Color.White
-            DirectCast(pvelement.Items(pvelement.Items.Count - 1), LightVisualElement).BorderBoxStyle = Telerik.WinControls.BorderBoxStyle.SingleBorder
-            DirectCast(pvelement.Items(pvelement.Items.Count - 1), LightVisualElement).BorderColor = Color.SkyBlue
+            pvelement.Items(pvelement.Items.Count - 1).BorderBoxStyle = Telerik.WinControls.BorderBoxStyle.SingleBorder
+            pvelement.Items(pvelement.Items.Count - 1).BorderColor = Color.SkyBlue
         End With
     End Sub
     Private Sub RTV1_NodeFormatting(sender As Object, e As TreeNodeFormattingEventArgs) Handles RTV1.NodeFormatting
@@ -184,9 +181,7 @@ Public Class FXMainAdmin
             ' Any failure while closing the hosted form is swallowed so that removing the tab goes
             ' ahead.
             Try
-                Dim X As New Form
-                X = CloseForm(e.Page.Name)
-                X.Close()
+                CloseForm(e.Page.Name).Close()
             Catch ex As Exception
 
             End Try
@@ -197,12 +192,12 @@ Public Class FXMainAdmin
     ''' Unknown keys return a new, unshown Form, so closing it has no effect on open tabs.
     ''' </summary>
     Function CloseForm(PrmText As String) As Form
-        Dim CF As New Form
+        Dim PromptForm As New Form
         Select Case PrmText
             Case "NUser"
-                CF = FXUserManage
+                PromptForm = FXUserManage
         End Select
-        Return CF
+        Return PromptForm
     End Function
     Private Sub FXMainAdmin_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Ending here also closes every other form and the background loop, which would otherwise

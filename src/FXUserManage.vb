@@ -290,7 +290,7 @@ Public Class FXUserManage
                     Try
                         Call clrcb()
                         Dim ur As String = dt.Rows(0)("userright")
-                        If ES(ur) <> "" Then
+                        If RemoveSpaces(ur) <> "" Then
                             Call RevRightAll(ur)
                         Else
                         End If

@@ -25,8 +25,7 @@ Module MCommon
     ''' </summary>
     Public Function GetNow()
         Dim now As DateTime = JsonSpecialScalar("select now()", False)
-        Dim now_as_string As String = Format(now, "yyyy-MM-dd HH:mm:ss").ToString()
-        Return now_as_string
+        Return Format(now, "yyyy-MM-dd HH:mm:ss")
     End Function
     ''' <summary>
     ''' Only the current thread's culture changes. Format, FormatNumber and IsNumeric below then use
@@ -48,9 +47,8 @@ Module MCommon
     ''' </summary>
     Public Function GetDayName(ByVal DaysinWeek As Integer)
         Dim DayName As String = ""
-        Dim UDaysinWeek As Integer = DaysinWeek
 
-        Select Case UDaysinWeek
+        Select Case DaysinWeek
             Case 0
                 DayName = "Minggu"
             Case 1
@@ -75,38 +73,37 @@ Module MCommon
     ''' Values outside 1–12 return "".
     ''' </summary>
     Public Function GetMonthRoman(ByVal VMonth As Integer)
-        Dim DayName As String = ""
-        Dim UDaysinWeek As Integer = VMonth
+        Dim MonthRoman As String = ""
 
-        Select Case UDaysinWeek
+        Select Case VMonth
             Case 1
-                DayName = "I"
+                MonthRoman = "I"
             Case 2
-                DayName = "II"
+                MonthRoman = "II"
             Case 3
-                DayName = "III"
+                MonthRoman = "III"
             Case 4
-                DayName = "IV"
+                MonthRoman = "IV"
             Case 5
-                DayName = "V"
+                MonthRoman = "V"
             Case 6
-                DayName = "VI"
+                MonthRoman = "VI"
             Case 7
-                DayName = "VII"
+                MonthRoman = "VII"
             Case 8
-                DayName = "VIII"
+                MonthRoman = "VIII"
             Case 9
-                DayName = "IX"
+                MonthRoman = "IX"
             Case 10
-                DayName = "X"
+                MonthRoman = "X"
             Case 11
-                DayName = "XI"
+                MonthRoman = "XI"
             Case 12
-                DayName = "XII"
+                MonthRoman = "XII"
 
         End Select
 
-        Return DayName
+        Return MonthRoman
 
     End Function
     Public Function LocalDate(ByVal date_parameter As Date)
@@ -282,7 +279,7 @@ Module MCommon
     Public Function MQ(name As String)
         Return name
     End Function
-    Public Function ES(name As String)
+    Public Function RemoveSpaces(name As String)
         ' Removes ordinary spaces only. Tabs and other whitespace remain.
         name = name.Replace(" ", "")
         Return name
@@ -298,30 +295,30 @@ Module MCommon
         End If
     End Sub
     ''' <summary>
-    ''' Allows only backspace (8) and ASCII digits. Setting Handled drops the character.
+    ''' Allows only backspace and ASCII digits. Setting Handled drops the character.
     ''' </summary>
     Public Sub LockNumber(ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Not Asc(e.KeyChar) = 8 Then
-            If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
+        If Not Asc(e.KeyChar) = Keys.Back Then
+            If Asc(e.KeyChar) < Keys.D0 Or Asc(e.KeyChar) > Keys.D9 Then
                 e.Handled = True
             End If
         End If
     End Sub
     Public Sub LockNumberMinus(ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Not Asc(e.KeyChar) = 8 Then
+        If Not Asc(e.KeyChar) = Keys.Back Then
             ' The minus sign is accepted at any position and any number of times.
             If Not Asc(e.KeyChar) = 45 Then
-                If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
+                If Asc(e.KeyChar) < Keys.D0 Or Asc(e.KeyChar) > Keys.D9 Then
                     e.Handled = True
                 End If
             End If
         End If
     End Sub
     Public Sub LockNumberDecimal(ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Not Asc(e.KeyChar) = 8 Then
+        If Not Asc(e.KeyChar) = Keys.Back Then
             ' Only "." is accepted as the decimal mark, regardless of culture.
             If Not Asc(e.KeyChar) = 46 Then
-                If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
+                If Asc(e.KeyChar) < Keys.D0 Or Asc(e.KeyChar) > Keys.D9 Then
                     e.Handled = True
                 End If
             End If
@@ -332,7 +329,7 @@ Module MCommon
     ''' Allows only ASCII letters and backspace. Spaces are rejected too.
     ''' </summary>
     Public Sub LockABC(ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Not Asc(e.KeyChar) = 8 Then
+        If Not Asc(e.KeyChar) = Keys.Back Then
             If Asc(e.KeyChar) < 65 Or Asc(e.KeyChar) > 90 Then
                 If Asc(e.KeyChar) < 97 Or Asc(e.KeyChar) > 122 Then
                     e.Handled = True
@@ -341,7 +338,7 @@ Module MCommon
         End If
     End Sub
     Public Sub LockBackSpace(ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Not Asc(e.KeyChar) = 8 Then
+        If Not Asc(e.KeyChar) = Keys.Back Then
             e.Handled = True
         End If
     End Sub

@@ -152,12 +152,12 @@ Module MView
     ''' </summary>
     Sub DGVStyle(ByVal D1 As DataGridView, ByVal ColNm() As String)
         For i As Integer = 0 To ColNm.Length - 1
-            D1.Columns(ColNm(i).ToString).HeaderCell.Style.BackColor = Color.PapayaWhip
+            D1.Columns(ColNm(i)).HeaderCell.Style.BackColor = Color.PapayaWhip
             ' The cell template is the pattern for new cells. Cells already in the column keep
             ' their current style, and rows added afterwards take these colours.
-            D1.Columns(ColNm(i).ToString).CellTemplate.Style.BackColor = Color.PapayaWhip
-            D1.Columns(ColNm(i).ToString).CellTemplate.Style.SelectionBackColor = Color.PapayaWhip
-            D1.Columns(ColNm(i).ToString).CellTemplate.Style.SelectionForeColor = Color.Red
+            D1.Columns(ColNm(i)).CellTemplate.Style.BackColor = Color.PapayaWhip
+            D1.Columns(ColNm(i)).CellTemplate.Style.SelectionBackColor = Color.PapayaWhip
+            D1.Columns(ColNm(i)).CellTemplate.Style.SelectionForeColor = Color.Red
         Next
     End Sub
 
@@ -334,7 +334,7 @@ Module MView
     ''' Opens the form maximized with its maximize and minimize buttons hidden. The user can still
     ''' restore it by other window commands.
     ''' </summary>
-    Sub FromStyle(ByVal Frm As Form)
+    Sub FormStyle(ByVal Frm As Form)
         Frm.WindowState = FormWindowState.Maximized
         Frm.MaximizeBox = False
         Frm.MinimizeBox = False
