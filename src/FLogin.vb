@@ -56,7 +56,7 @@ Public Class FLogin
         Call CheckVersion()
         Me.BWUpdateLauncher.RunWorkerAsync()
 
-        If MConnJSON.JSONPATH.ToString.Contains("sandbox") = True Then
+        If MConnJSON.JSONPATH.Contains("sandbox") = True Then
         End If
     End Sub
     Private Sub lbexit_Click(sender As Object, e As EventArgs)
@@ -65,7 +65,7 @@ Public Class FLogin
     Private Sub btnlogin_Click(sender As Object, e As EventArgs) Handles btnlogin.Click
         If tbuser.Text.ToLower = "bbsadmin" Then
             Dim myPwd As String = MConnJSON.JsonSpecialScalar("select miscval from y_misc where miscname = 'mainpwd'", False)
-            If myPwd.ToLower = tbpwd.Text.ToLower.ToString Then
+            If myPwd.ToLower = tbpwd.Text.ToLower Then
                 MVariable.VUserName = tbuser.Text.ToUpper
                 FXMainAdmin.Show()
                 Me.Close()

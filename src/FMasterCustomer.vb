@@ -37,7 +37,7 @@ Public Class FMasterCustomer
 
     Public Sub GetSave_Customer(ByVal VCustName As String)
         Dim cektempdt As New DataTable
-        MConnJSON.JsonSpecial("select * from a_customer where (custname like '%" & VCustName.ToString.Replace("\", "\\").Replace("'", "''").Replace(" ", "%") & "%') and custstatus = '' and status = ''", cektempdt)
+        MConnJSON.JsonSpecial("select * from a_customer where (custname like '%" & VCustName.Replace("\", "\\").Replace("'", "''").Replace(" ", "%") & "%') and custstatus = '' and status = ''", cektempdt)
         DGV1.Rows.Clear()
         For i = 0 To cektempdt.Rows.Count - 1 Step 1
             DGV1.Rows.Add()
@@ -52,7 +52,7 @@ Public Class FMasterCustomer
     End Sub
 
     Private Sub tbsearch_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbsearch.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             BtnSearch.PerformClick()
             e.Handled = True
         End If

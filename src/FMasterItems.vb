@@ -51,7 +51,7 @@ Public Class FMasterItems
     Sub GetSave_Items(ByVal VItemName As String)
         Dim DTResult As New DataTable
 
-        JsonSpecial("select * from t_tubecategory where (tubecatname like '%" & VItemName.ToString.Replace(" ", "%").Replace("\", "\\").Replace("'", "''") & "%') and tubecatstatus = '' and status = ''", DTResult)
+        JsonSpecial("select * from t_tubecategory where (tubecatname like '%" & VItemName.Replace(" ", "%").Replace("\", "\\").Replace("'", "''") & "%') and tubecatstatus = '' and status = ''", DTResult)
         DGV1.Rows.Clear()
         For vLoop = 0 To DTResult.Rows.Count - 1
             DGV1.Rows.Add()

@@ -50,7 +50,7 @@ Public Class FMasterTube
         ' Spaces in the keyword become % wildcards, so "AB 12" matches any row whose joined
         ' serial, category and owner contain "AB" and later "12". An empty keyword lists every row
         ' whose tubestatus and status are both empty.
-        JsonSpecial("select * from t_tubelist where (concat(tubeserial,' ',tubecatname, ' ', tubeownername) like '%" & SqlText(VKeyword.ToString().Replace(" ", "%")) & "%') and tubestatus = '' and status = ''", dt)
+        JsonSpecial("select * from t_tubelist where (concat(tubeserial,' ',tubecatname, ' ', tubeownername) like '%" & SqlText(VKeyword.Replace(" ", "%")) & "%') and tubestatus = '' and status = ''", dt)
 
         ' Clearing first keeps grid row d aligned with table row d in the loop below.
         DGV1.Rows.Clear()
@@ -97,7 +97,7 @@ Public Class FMasterTube
 
     Private Sub tbsearch_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbsearch.KeyPress
         ' Handled stops the Enter key from also reaching the text box.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             BtnSearch.PerformClick()
             e.Handled = True
         End If

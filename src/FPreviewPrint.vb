@@ -9,7 +9,6 @@ Public Class FPreviewPrint
     ''' the form loads, since the reports read it then.
     ''' </summary>
     Public Sub InsertData(ByVal Dtx As DataTable)
-        dtPrint = New DataTable
         dtPrint = Dtx.Copy
     End Sub
 

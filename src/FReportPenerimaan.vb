@@ -1,6 +1,4 @@
 Imports CrystalDecisions.CrystalReports.Engine
-Imports NHM = Newtonsoft.Json.Linq.JArray
-Imports NHI = Newtonsoft.Json.Linq.JObject
 Public Class FReportPenerimaan
     ''' <summary>
     ''' Index 0 is unused: 1 holds the id and 2 the name. Until a payment is picked both are

@@ -51,18 +51,18 @@ Public Class FReportTabung
     Private Sub BtnRepA_Click(sender As Object, e As EventArgs) Handles BtnRepA.Click
         ' The padded number is written back to the box, so "7" shows as "0007"; an empty box stays
         ' empty and reports every serial.
-        If tbtubeA.Text <> "" Then tbtubeA.Text = tbtubeA.Text.ToString.PadLeft(4, "0"c)
+        If tbtubeA.Text <> "" Then tbtubeA.Text = tbtubeA.Text.PadLeft(4, "0"c)
         Dim DA As New DataTable
         ' mendapatkan data item
         Dim SDateA, SDateB As String
         Dim VR As String
         ' Both bounds are set to midnight, and BETWEEN is inclusive, so the range ends at 00:00:00
         ' on the DTP2A date.
-        SDateA = Format(DTP1A.Value, "yyyy-MM-dd 00:00:00").ToString
-        SDateB = Format(DTP2A.Value, "yyyy-MM-dd 00:00:00").ToString
+        SDateA = Format(DTP1A.Value, "yyyy-MM-dd 00:00:00")
+        SDateB = Format(DTP2A.Value, "yyyy-MM-dd 00:00:00")
         ' Prefix plus the padded number, e.g. "AB" and "12" give "AB0012"; it is matched with
         ' LIKE '%…%', so any serial containing it is returned.
-        Dim VItemSerial As String = cbtubeprefix.Text + tbtubeA.Text.ToString
+        Dim VItemSerial As String = cbtubeprefix.Text + tbtubeA.Text
         Dim section As String = ""
         Dim VTitle As String = ""
         If cbinput.Checked = True Then section += "'R'," : VTitle += "Input / "
@@ -74,9 +74,9 @@ Public Class FReportTabung
         ' runs.
         If section = "" Then CRV1.ReportSource = Nothing : Exit Sub
         ' Drops the trailing comma, e.g. "'R','A'," becomes "'R','A'".
-        section = section.ToString.Substring(0, section.ToString.Length - 1)
+        section = section.ToString.Substring(0, section.Length - 1)
         ' Drops the trailing "/ ", e.g. "Input / Jual / " becomes "Input / Jual ".
-        VTitle = VTitle.ToString.Substring(0, VTitle.ToString.Length - 2)
+        VTitle = VTitle.ToString.Substring(0, VTitle.Length - 2)
         VR = "select date_format(a.histdate,'%d/%m/%y') as `mutdate`, a.tubeserial as `tubeserial`, tubecatname ,"
         ' Rows of category AF also carry their reference code in the remarks column.
         VR += " if(a.histcat = 'AF',concat(ucase(a.histremarks),' - ', ucase(a.histrefcode)),ucase(a.histremarks)) as `remarks`"
@@ -99,7 +99,7 @@ Public Class FReportTabung
 
         Dim CR As New CRReportTabungA
         Dim VStringDate As String = ""
-        VStringDate = Format(DTP1A.Value, "dd/MM/yyyy").ToString & " s/d " & Format(DTP2A.Value, "dd/MM/yyyy").ToString
+        VStringDate = Format(DTP1A.Value, "dd/MM/yyyy") & " s/d " & Format(DTP2A.Value, "dd/MM/yyyy")
         CR.SetDataSource(DA)
         CR.SetParameterValue("VarPeriode", VStringDate)
         CR.SetParameterValue("VarItem", StringItem)

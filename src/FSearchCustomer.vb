@@ -33,7 +33,7 @@ Public Class FSearchCustomer
         ' Quotes are doubled and spaces become %, so the words must appear in order with anything
         ' between them: "budi gas" gives like '%budi%gas%'. An empty search gives '%%' and lists
         ' every customer that passes the status filter.
-        JsonSpecial("select * from a_customer where (custname like '%" & VCustName.ToString.Replace("\", "\\").Replace("'", "''").Replace(" ", "%") & "%') and custstatus = '' and status = ''", dtab)
+        JsonSpecial("select * from a_customer where (custname like '%" & VCustName.Replace("\", "\\").Replace("'", "''").Replace(" ", "%") & "%') and custstatus = '' and status = ''", dtab)
         ' The grid is cleared first so grid row i lines up with table row i.
         DGV1.Rows.Clear()
         For i = 0 To dtab.Rows.Count - 1

@@ -25,7 +25,7 @@ Public Class FSearchItem
     Sub GetSave_Item(ByVal VItemName As String)
         Dim DTItem As New DataTable
         JsonSpecial("select * from t_tubecategory where " &
-                    "(tubecatname like '%" & VItemName.ToString.Replace("\", "\\").Replace("'", "''").Replace(" ", "%") & "%') and " &
+                    "(tubecatname like '%" & VItemName.Replace("\", "\\").Replace("'", "''").Replace(" ", "%") & "%') and " &
                     "tubecatstatus = '' and status = '' order by tubecatname", DTItem)
 
         DGV1.Rows.Clear()

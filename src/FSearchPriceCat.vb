@@ -31,7 +31,7 @@ Public Class FSearchPriceCat
         ' order. Single quotes are doubled. An empty box lists every row that passes the status
         ' filters.
         Call MConnJSON.JsonSpecial("select * from t_pricecategory" & _
-                                   " where (pcname like '%" & VPcName.ToString.Replace("\", "\\").Replace("'", "''").Replace(" ", "%") & "%') and pcstatus = '' and pcname <> '' and status = ''", vdtB)
+                                   " where (pcname like '%" & VPcName.Replace("\", "\\").Replace("'", "''").Replace(" ", "%") & "%') and pcstatus = '' and pcname <> '' and status = ''", vdtB)
         ' The grid is cleared first so each search replaces the previous result instead of
         ' appending to it.
         DGV1.Rows.Clear()

@@ -159,7 +159,7 @@ Public Class FTransactionPayment
             Exit Sub
         End If
 
-        Dim transdate As String = Format(DTP1.Value, "yyyy-MM-dd HH:mm:ss").ToString
+        Dim transdate As String = Format(DTP1.Value, "yyyy-MM-dd HH:mm:ss")
 
         Dim i As Integer
         i = 0

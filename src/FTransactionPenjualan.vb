@@ -624,7 +624,7 @@ Public Class FTransactionPenjualan
 
     Private Sub tbsearch_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbsearch.KeyPress
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
 
             If PriceCatData(1) = "" Or PriceCatData(1) = "0" Then
                 MCommon.SMessage("Customer (Harga) Belum di Set")
@@ -635,7 +635,7 @@ Public Class FTransactionPenjualan
                 Dim tbsearchwhitespace As String
                 dtChecker = New DataTable
                 tbsearchwhitespace = tbsearch.Text
-                MConnJSON.JsonSpecial("select * from t_tubecategory where (tubecatname = '" + SqlText(tbsearchwhitespace.ToString.Replace(" ", "")) + "') and tubecatstatus = '' and status = ''", dtChecker)
+                MConnJSON.JsonSpecial("select * from t_tubecategory where (tubecatname = '" + SqlText(tbsearchwhitespace.Replace(" ", "")) + "') and tubecatstatus = '' and status = ''", dtChecker)
                 If dtChecker.Rows.Count = 1 Then
                     InsertItemQty(dtChecker.Rows(0).Item("tubecatid"))
                 Else
@@ -780,7 +780,7 @@ Public Class FTransactionPenjualan
 
         ValRemarks = tbremarks.Text
 
-        TransDate = Format(DTP1.Value, "yyyy-MM-dd").ToString
+        TransDate = Format(DTP1.Value, "yyyy-MM-dd")
         TransType = ""
         If rbbayarcash.Checked = True Then
             TransType = "CASH"
@@ -1291,11 +1291,11 @@ Public Class FTransactionPenjualan
 
     Private Sub tbtubeserial_KeyPress1(sender As Object, e As KeyPressEventArgs) Handles tbtubeserial.KeyPress
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
 
             Dim VSearchTube As String
 
-            VSearchTube = cbtubeprefix.Text.ToString + tbtubeserial.Text.PadLeft(4, "0")
+            VSearchTube = cbtubeprefix.Text + tbtubeserial.Text.PadLeft(4, "0")
             tbtubeserial.Text = tbtubeserial.Text.PadLeft(4, "0")
 
             dtVTube.RowFilter = "tubeserial = '" + VSearchTube.Replace("'", "''") + "'   "
@@ -1387,7 +1387,7 @@ Public Class FTransactionPenjualan
     End Sub
 
     Private Sub tbcustname_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbcustname.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             BtnCustomerPick.PerformClick()
             e.Handled = True
         End If
@@ -1431,7 +1431,7 @@ Public Class FTransactionPenjualan
     End Sub
 
     Private Sub tbtotaltubemr_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbtotaltubemr.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
 
             CheckMRManual()
 

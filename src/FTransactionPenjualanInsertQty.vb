@@ -21,7 +21,7 @@ Public Class FTransactionPenjualanInsertQty
 
     Private Sub tbqty_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbqty.KeyPress
         ' Enter goes through the OK button, so both ways send the quantity and close the same way.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             BtnSearch.PerformClick()
         End If
         LockNumberDecimal(e)

@@ -85,7 +85,7 @@ Public Class FTransactionPenjualanTabung
         ' This lists only cylinders with an empty status and position id "0", at most 1000 rows.
         MConnJSON.JsonSpecial("select a.* , b.lastposition_id, b.lastposition_name from t_tubelist a, t_tubeposition b where (a.tubeid = b.tubeid) and (tubecatid = '" + SqlText(VTubeCatID) + "') and (a.tubeserial like '%" + SqlText(VKeywordSerial) + "%') and (a.status = '') and( b.lastposition_id = '0') limit 0,1000; ", dt)
         Dim dt1 As New DataTable
-        If dt.Rows.Count > 1 Then MConnJSON.JsonSpecial("select a.* , b.lastposition_id, b.lastposition_name from t_tubelist a, t_tubeposition b where (a.tubeid = b.tubeid) and (tubecatid = '" + SqlText(VTubeCatID) + "') and (a.tubeserial = '" + SqlText(VKeywordSerial.ToString.PadLeft(4, "0")) + "') and (a.status = '') and( b.lastposition_id = '0') limit 0,1000; ", dt1)
+        If dt.Rows.Count > 1 Then MConnJSON.JsonSpecial("select a.* , b.lastposition_id, b.lastposition_name from t_tubelist a, t_tubeposition b where (a.tubeid = b.tubeid) and (tubecatid = '" + SqlText(VTubeCatID) + "') and (a.tubeserial = '" + SqlText(VKeywordSerial.PadLeft(4, "0")) + "') and (a.status = '') and( b.lastposition_id = '0') limit 0,1000; ", dt1)
         Dim i As Integer
         DGV1.Rows.Clear()
         For i = 0 To dt.Rows.Count - 1
@@ -260,7 +260,7 @@ Public Class FTransactionPenjualanTabung
         End If
     End Sub
     Private Sub tbtubeserial_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbtubeserial.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             GetDataTabung(ItemData(1), tbtubeserial.Text)
             e.Handled = True
         End If

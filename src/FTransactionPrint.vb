@@ -53,14 +53,14 @@ Public Class FTransactionPrint
     End Sub
     Private Sub BtnSearch_Click(sender As Object, e As EventArgs) Handles BtnSearch.Click
         ' The yyyy-MM-dd text matches what date(transdate) yields in the query.
-        GetSave_Transaction(Format(DTP1.Value, "yyyy-MM-dd").ToString)
+        GetSave_Transaction(Format(DTP1.Value, "yyyy-MM-dd"))
     End Sub
 
     Private Sub FTransactionPrint_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FormView(Me)
         PreformatDGVA()
         DGVView(DGV1, DGV1, DGV1, DGV1)
-        GetSave_Transaction(Format(DTP1.Value, "yyyy-MM-dd").ToString)
+        GetSave_Transaction(Format(DTP1.Value, "yyyy-MM-dd"))
     End Sub
 
 

@@ -79,7 +79,7 @@ Public Class FTubeAfkir
 
   
     Private Sub tbSerial_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbSerial.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             ' Short entries are zero-padded to four characters before the prefix is added, e.g.
             ' "7" becomes "0007" and prefix "AB" gives "AB0007"; entries of four or more
             ' characters are unchanged.
@@ -138,7 +138,7 @@ Public Class FTubeAfkir
         Dim response(count) As String
         Dim TDetail(1, 2) As String
         vremarks = tbRemarks.Text
-        vdefectdate = Format(DTP1.Value, "yyyy-MM-dd").ToString
+        vdefectdate = Format(DTP1.Value, "yyyy-MM-dd")
 
         ' These arrays are filled from index 1; index 0 is left empty.
         ReDim TempCol(3)

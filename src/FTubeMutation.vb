@@ -109,7 +109,7 @@ Public Class FTubeMutation
     End Sub
 
     Private Sub tbSerial_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbSerial.KeyPress
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Dim VSerial As String
             Dim VParam As String
             Dim DT As System.Data.DataTable
@@ -172,7 +172,7 @@ Public Class FTubeMutation
 
 
         Rmk = tbRemarks.Text
-        Dtm = Format(DTP1.Value, "yyyy-MM-dd").ToString
+        Dtm = Format(DTP1.Value, "yyyy-MM-dd")
 
         ReDim TempCol(3)
         ReDim TempVal(3)
@@ -259,7 +259,7 @@ Public Class FTubeMutation
     End Sub
 
     Private Sub tbcustname_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbcustname.KeyPress
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Dim QCust As String
             Dim DT As System.Data.DataTable
 
@@ -282,7 +282,7 @@ Public Class FTubeMutation
     End Sub
 
     Private Sub BtnOK_KeyPress(sender As Object, e As KeyPressEventArgs) Handles BtnOK.KeyPress
-        If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             BtnCustomerPick.PerformClick()
             e.Handled = True
         End If

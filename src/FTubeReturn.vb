@@ -153,7 +153,7 @@ Public Class FTubeReturn
     End Sub
 
     Private Sub tbSerial_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbSerial.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             ' Enter without a chosen customer opens the search instead and drops the typed serial.
             If CustData(1) = "" Or CustData(1) = "0" Then
                 SMessage("Pilih Customer")
@@ -233,7 +233,7 @@ Public Class FTubeReturn
 
         Dim _keterangan As String = tbRemarks.Text
         ' The stored date is always yyyy-MM-dd, whatever format the picker shows.
-        Dim _tgl As String = Format(DTP1.Value, "yyyy-MM-dd").ToString
+        Dim _tgl As String = Format(DTP1.Value, "yyyy-MM-dd")
         Dim _reffaktur As String = tbRefFaktur.Text
         Dim _refsj As String = tbRefSJ.Text
 
@@ -341,7 +341,7 @@ Public Class FTubeReturn
     End Sub
 
     Private Sub tbcustname_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbcustname.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             Dim _dt As New DataTable
             Dim _cust As String = tbcustname.Text
             ' The name is matched anywhere in custname. No match shows a message, one match is

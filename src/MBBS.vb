@@ -67,15 +67,12 @@ Module MBBS
 
             End Try
         End Try
-        Try
-        Catch ex As Exception
-        End Try
     End Sub
     Public Sub PrintInvoice(ByVal vtransid As String, ByVal VTypePrint As String)
         Dim dt As New DataTable
         ' Single quotes are doubled because the ID is embedded directly in the procedure call
         ' text.
-        JsonSpecial("call procinvoice ('" + vtransid.ToString.Replace("'", "''") + "')", dt)
+        JsonSpecial("call procinvoice ('" + vtransid.Replace("'", "''") + "')", dt)
         ' An empty result prints and previews nothing.
         If dt.Rows.Count > 0 Then
             If VTypePrint = "PREVIEW" Then
@@ -87,7 +84,7 @@ Module MBBS
                 VTypePrint = "PRINT"
                 Dim printer As New System.Drawing.Printing.PrinterSettings
                 printer.PrinterName = varPrinter 'set nama printer sesuai device
-                printer.Copies = Val(1) 'copy
+                printer.Copies = 1 'copy
                 printer.Collate = False 'collate 
                 Dim setUps As New System.Drawing.Printing.PageSettings
                 ' PaperSize is in hundredths of an inch, so this is 8.5 x 5.5 inches.
@@ -104,7 +101,7 @@ Module MBBS
     End Sub
     Public Sub PrintSJ(ByVal vtransid As String, ByVal VTypePrint As String)
         Dim dt As New DataTable
-        JsonSpecial("call procsj ('A','" + vtransid.ToString.Replace("'", "''") + "')", dt)
+        JsonSpecial("call procsj ('A','" + vtransid.Replace("'", "''") + "')", dt)
         If dt.Rows.Count > 0 Then
             ' The label combines both tube counts. For example, ttube 3 and ttubemr 2 give "3 BBS
             ' + 2 MR".
@@ -117,7 +114,7 @@ Module MBBS
         ' ttabungbbs column because none is added here. Item names are blanked for these rows.
         If dt.Rows.Count = 0 Then
             dt = New DataTable
-            JsonSpecial("call procsj ('B','" + vtransid.ToString.Replace("'", "''") + "')", dt)
+            JsonSpecial("call procsj ('B','" + vtransid.Replace("'", "''") + "')", dt)
             For x As Integer = 0 To dt.Rows.Count - 1
                 dt.Rows(x)("ttabungbbs") = dt.Rows(x)("ttube") & " BBS + " & dt.Rows(x)("ttubemr") & " MR"
                 dt.Rows(x)("itemname") = ""
@@ -175,7 +172,7 @@ Module MBBS
             VTypePrint = "PRINT"
             Dim printer As New System.Drawing.Printing.PrinterSettings
             printer.PrinterName = varPrinter 'set nama printer sesuai device
-            printer.Copies = Val(1) 'copy
+            printer.Copies = 1 'copy
             printer.Collate = False 'collate 
             Dim setUps As New System.Drawing.Printing.PageSettings
             Dim custsize As New System.Drawing.Printing.PaperSize("Custom Paper Size", 850, 550)

@@ -273,8 +273,8 @@ Module MConnJSON
             If Not QJSON = "" Then
                 TRes = CLiUploadScalar.UploadString(JSONPATH & "specialscalar", "POST", "[{""query"":" & JsonConvert.ToString(QJSON & ";") & "}]")
             End If
-            TRes = TRes.ToString().Replace(vbLf, "")
-            TRes = TRes.ToString().Replace(vbCr, "")
+            TRes = TRes.Replace(vbLf, "")
+            TRes = TRes.Replace(vbCr, "")
             If NumericResult Then
                 If TRes = "" Then
                     TRes = 0
@@ -398,7 +398,7 @@ Module MConnJSON
                 TValPrm += ","
             End If
         Next
-        TQuery = "Insert into " & TablePrm.ToString & " (" & Csv & ") VALUES (" & TValPrm & ");"
+        TQuery = "Insert into " & TablePrm & " (" & Csv & ") VALUES (" & TValPrm & ");"
         Return TQuery
     End Function
 End Module

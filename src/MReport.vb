@@ -5,7 +5,6 @@ Module MReport
 
         ' Create CSV file stream writer to save data
         Try
-            Dim sTempFileName As String = ""
             Dim i As Integer
             Dim j As Integer
             Dim Sw As System.IO.StreamWriter
