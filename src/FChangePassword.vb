@@ -1,6 +1,5 @@
 Imports Telerik.WinControls
 Imports Telerik.WinControls.UI
-Imports Telerik.WinControls.Data
 
 
 Public Class FChangePassword

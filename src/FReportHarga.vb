@@ -1,6 +1,4 @@
 Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.ReportSource
-Imports System.Data.OleDb
 Imports Newtonsoft.Json
 
 Public Class FReportHarga

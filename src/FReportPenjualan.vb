@@ -1,6 +1,5 @@
 Imports CrystalDecisions.CrystalReports.Engine
 Imports System.Drawing.Printing
-Imports System.Data.OleDb
 Public Class FReportPenjualan
     ''' <summary>
     ''' Slots 1 (id) and 2 (name) are used; slot 0 never is. Both start as Nothing, which the

@@ -1,7 +1,6 @@
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 Imports System.Data
-Imports System.Data.SqlClient
 Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 Imports System.Drawing.Printing

@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-Imports System.Drawing.Drawing2D
 Imports Telerik.WinControls.UI
 
 Public Class FSearchPriceCat

@@ -1,10 +1,5 @@
-Imports System.Data.SqlClient
 Imports Telerik.WinControls.UI
-Imports Telerik.WinControls.Data
 Imports Telerik.WinControls
-Imports Telerik.WinControls.Primitives
-Imports Telerik.WinControls.UI.Localization
-Imports Telerik.WinControls.Themes
 Imports Newtonsoft.Json
 
 Public Class FXUserManage
