@@ -146,7 +146,6 @@ Public Class FMasterCustomer
 
         Dim arrQ(1) As String
         Dim arrM(1, 2) As String
-        arrQ(1) = MConnJSON.QInstJSON("", MVariable.TempCol, MVariable.TempVal, "", "")
         arrM(1, 1) = "POST"
         arrM(1, 2) = "ax_addcustomer"
         arrQ(1) = MConnJSON.QInstJSON("", MVariable.TempCol, MVariable.TempVal, "", "")

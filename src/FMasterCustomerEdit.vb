@@ -161,8 +161,6 @@ Public Class FMasterCustomerEdit
         Dim arrstr(1) As String
         Dim arrhead(1, 2) As String
 
-        arrstr(1) = CStr(MConnJSON.QInstJSON("", MVariable.TempCol, MVariable.TempVal, "", ""))
-
         ' Row 1 of arrhead gives the HTTP method and the endpoint name for request 1 in arrstr.
         arrhead(1, 1) = "POST"
         arrhead(1, 2) = "ax_editcustomer"

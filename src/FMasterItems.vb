@@ -1,6 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.Shared
-
 Public Class FMasterItems
     Sub PreformatDGVA()
         Dim ImgCol As New DataGridViewImageColumn
@@ -168,7 +165,7 @@ Public Class FMasterItems
 
         If rbtubeyes.Checked Then
             vTube = "T"
-        ElseIf rbformulano.Checked Then
+        ElseIf rbtubeno.Checked Then
             vTube = "F"
         End If
 
@@ -194,7 +191,6 @@ Public Class FMasterItems
 
         Dim VarUrl(1) As String
         Dim VarParam(1, 2) As String
-        VarUrl(1) = QInstJSON("", TempCol, TempVal, "", "")
 
         VarParam(1, 1) = "POST"
         VarParam(1, 2) = "ax_addtubecategory_items"
@@ -247,7 +243,6 @@ Public Class FMasterItems
             TempVal(2) = VUserName
 
             Dim VarUrl(1) As String
-            Dim VarParam(1, 2) As String
             VarUrl(1) = QInstJSON("", TempCol, TempVal, "", "")
 
             QExecuteJSONSingle(VarUrl, "POST", "ax_deletetubecategory_items", dtResultJson, "", "")

@@ -104,7 +104,6 @@ Public Class FMasterItemsEdit
         Dim arrQuery(1) As String
 
         Dim arrHeader(1, 2) As String
-        arrQuery(1) = MConnJSON.QInstJSON("", MVariable.TempCol, MVariable.TempVal, "", "")
         arrHeader(1, 1) = "POST"
         arrHeader(1, 2) = "ax_edittubecategory_items"
 

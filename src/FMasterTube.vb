@@ -1,4 +1,3 @@
-Imports Newtonsoft.Json
 Public Class FMasterTube
     ''' <summary>
     ''' Index 0 is unused in all these arrays; slots 1 to 3 hold id, name and prefix.
@@ -14,15 +13,15 @@ Public Class FMasterTube
 
     Sub PreformatDGVA()
         With DGV1
-            Dim ColEdit As New DataGridViewImageColumn
-            With ColEdit
+            Dim ColDelete As New DataGridViewImageColumn
+            With ColDelete
                 .HeaderText = ""
                 .Name = "ColDel"
                 .Image = My.Resources.trash
                 .ImageLayout = DataGridViewImageCellLayout.NotSet
             End With
-            Dim ColEdit2 As New DataGridViewImageColumn
-            With ColEdit2
+            Dim ColEdit As New DataGridViewImageColumn
+            With ColEdit
                 .HeaderText = ""
                 .Name = "ColEdit"
                 .Image = My.Resources.edit
@@ -32,8 +31,8 @@ Public Class FMasterTube
             .Columns.Add("tubeserial", "No Tabung")
             .Columns.Add("tubecatname", "Kategori Tabung")
             .Columns.Add("tubeownername", "Pemilik")
-            .Columns.Add(ColEdit2)
             .Columns.Add(ColEdit)
+            .Columns.Add(ColDelete)
 
             .Columns("tubeid").Visible = False
             .Columns("tubeserial").Width = 150
@@ -143,7 +142,7 @@ Public Class FMasterTube
     Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
         ' The stored serial is prefix plus typed number: prefix "AB" and "0123" give "AB0123".
         ' Both the duplicate check and the insert use this combined value.
-        Dim vpref As String = tbitemprefix.Text & tbtubeserial.Text
+        Dim vserial As String = tbitemprefix.Text & tbtubeserial.Text
 
         If tbtubeserial.Text.Replace(" ", "") = "" Then
             tbtubeserial.Focus()
@@ -154,7 +153,7 @@ Public Class FMasterTube
             Else
                 ' Only rows with empty tubestatus and status count as duplicates. Val turns a
                 ' non-numeric reply into 0.
-                Dim getserial = JsonSpecialScalar("select count(*) from t_tubelist where tubeserial = '" & SqlText(vpref) & "'  and tubestatus = '' and status = ''", False)
+                Dim getserial = JsonSpecialScalar("select count(*) from t_tubelist where tubeserial = '" & SqlText(vserial) & "'  and tubestatus = '' and status = ''", False)
                 If Val(getserial) > 0 Then
                     SMessage("Nomor tabung sudah tersimpan")
                 Else
@@ -175,18 +174,17 @@ Public Class FMasterTube
                     TempCol(8) = "createdname"
 
                     TempVal(1) = ""
-                    TempVal(2) = vpref
+                    TempVal(2) = vserial
                     TempVal(3) = ItemData(1)
                     TempVal(4) = ItemData(2)
-                    TempVal(5) = OWnData(1)
-                    TempVal(6) = OWnData(2)
+                    TempVal(5) = OwnData(1)
+                    TempVal(6) = OwnData(2)
                     TempVal(7) = vremarks
                     TempVal(8) = VUserName
 
                     Dim query(1) As String
                     Dim apinya(1, 2) As String
 
-                    query(1) = QInstJSON("", TempCol, TempVal, "", "")
                     apinya(1, 1) = "POST"
                     apinya(1, 2) = "ax_addtube"
 
@@ -240,7 +238,6 @@ Public Class FMasterTube
             TempVal(2) = VUserName
 
             Dim query(1) As String
-            Dim apinya(1, 2) As String
 
             query(1) = QInstJSON("", TempCol, TempVal, "", "")
 
@@ -280,15 +277,15 @@ Public Class FMasterTube
         SetDataItem(DefaultItemData(1), DefaultItemData(2), DefaultItemData(3))
     End Sub
 
-    Dim OWnData(2) As String
+    Dim OwnData(2) As String
     ''' <summary>
     ''' "0" with "FENSAREX" is the owner set at load and on clear; keep both calls alike.
     ''' </summary>
     Sub SetDataOwn(ByVal VOwnID As String, ByVal VOwnName As String)
-        OWnData(1) = VOwnID
-        OWnData(2) = VOwnName
+        OwnData(1) = VOwnID
+        OwnData(2) = VOwnName
 
-        tbownname.Text = OWnData(2)
+        tbownname.Text = OwnData(2)
     End Sub
 
     Private Sub BtnOwnClear_Click(sender As Object, e As EventArgs) Handles BtnOwnClear.Click

@@ -2,7 +2,7 @@ Public Class FMasterTubeEdit
     ''' <summary>
     ''' These arrays are read from index 1; slot 0 is never set.
     ''' </summary>
-    Dim EditData(1), SavedData(2), ItemData(2), OWnData(2) As String
+    Dim EditData(1), SavedData(2), ItemData(2), OwnData(2) As String
     Sub SetDataEdit(ByVal VTUBEID As String)
         SavedData = New String(3) {} 'defaultnya 2
         EditData(1) = VTUBEID
@@ -31,9 +31,9 @@ Public Class FMasterTubeEdit
         tbitemname.Text = ItemData(2)
     End Sub
     Sub SetDataOwn(ByVal VOwnID As String, ByVal VOwnName As String)
-        OWnData(1) = VOwnID
-        OWnData(2) = VOwnName
-        tbownname.Text = OWnData(2)
+        OwnData(1) = VOwnID
+        OwnData(2) = VOwnName
+        tbownname.Text = OwnData(2)
     End Sub
     Private Sub BtnOwnClear_Click(sender As Object, e As EventArgs) Handles BtnOwnClear.Click
         ' Owner ID "0" with this name is the reset pair, also used by ClearData.
@@ -49,9 +49,8 @@ Public Class FMasterTubeEdit
         ReDim TempCol(8) : ReDim TempVal(8)
         ' TempCol(n) names the column for TempVal(n); both run 1 to 8 and must stay paired.
         TempCol(1) = "tubeid" : TempCol(2) = "tubeserial" : TempCol(3) = "tubecatid" : TempCol(4) = "tubecatname" : TempCol(5) = "tubeownerid" : TempCol(6) = "tubeownername" : TempCol(7) = "tuberemarks" : TempCol(8) = "createdname"
-        TempVal(1) = EditData(1) : TempVal(2) = VSerial : TempVal(3) = ItemData(1) : TempVal(4) = ItemData(2) : TempVal(5) = OWnData(1) : TempVal(6) = OWnData(2) : TempVal(7) = VKeterangan : TempVal(8) = VUserName
+        TempVal(1) = EditData(1) : TempVal(2) = VSerial : TempVal(3) = ItemData(1) : TempVal(4) = ItemData(2) : TempVal(5) = OwnData(1) : TempVal(6) = OwnData(2) : TempVal(7) = VKeterangan : TempVal(8) = VUserName
         Dim VAction(1) As String : Dim VMethod(1, 2) As String
-        VAction(1) = MConnJSON.QInstJSON("", TempCol, TempVal, "", "")
         VMethod(1, 1) = "POST" : VMethod(1, 2) = "ax_edittube"
         VAction(1) = MConnJSON.QInstJSON("", TempCol, TempVal, "", "")
         MConnJSON.QExecuteJSON(VAction, VMethod, dtResultJson, "", "")

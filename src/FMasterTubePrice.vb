@@ -6,11 +6,11 @@ Public Class FMasterTubePrice
     Dim dtPriceSave As New DataTable
     Dim DefaultItemData(2), DefaultPriceCatData(2), PriceCatData(2), ItemData(2) As String
     Public Sub PreformatDGVA()
-        Dim bl As New DataGridViewImageColumn
-        bl.HeaderText = ""
-        bl.Name = "ColDel"
-        bl.Image = My.Resources.Resources.trash
-        bl.ImageLayout = DataGridViewImageCellLayout.NotSet
+        Dim ColDelete As New DataGridViewImageColumn
+        ColDelete.HeaderText = ""
+        ColDelete.Name = "ColDel"
+        ColDelete.Image = My.Resources.Resources.trash
+        ColDelete.ImageLayout = DataGridViewImageCellLayout.NotSet
         With DGV1
             .Columns.Add("tubepriceid", "tubepriceid")
             .Columns.Add("pricecatid", "pricecatid")
@@ -38,7 +38,6 @@ Public Class FMasterTubePrice
     ''' per row.
     ''' </summary>
     Public Sub GetAllPrice()
-        dtv = New DataView
         dtPriceSave = New DataTable
         MConnJSON.JsonSpecial("select " & _
                               " tubepriceid, " & _
@@ -232,7 +231,6 @@ Public Class FMasterTubePrice
             Dim item(1) As String
             ' Row 1 holds the HTTP method and the endpoint for item(1).
             Dim valueitem(,) As String = New String(1, 2) {}
-            item(1) = MConnJSON.QInstJSON("", MVariable.TempCol, MVariable.TempVal, "", "")
             valueitem(1, 1) = "POST"
             valueitem(1, 2) = "ax_settubeprice"
             item(1) = MConnJSON.QInstJSON("", MVariable.TempCol, MVariable.TempVal, "", "")

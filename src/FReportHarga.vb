@@ -1,6 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
-Imports Newtonsoft.Json
-
 Public Class FReportHarga
 
     'DECLAEARTION FOR PRICE CAT DATA

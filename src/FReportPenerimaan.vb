@@ -1,4 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
 Public Class FReportPenerimaan
     ''' <summary>
     ''' Index 0 is unused: 1 holds the id and 2 the name. Until a payment is picked both are

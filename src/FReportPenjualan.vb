@@ -1,4 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
 Imports System.Drawing.Printing
 Public Class FReportPenjualan
     ''' <summary>

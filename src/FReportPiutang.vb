@@ -1,5 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.Shared
 Public Class FReportPiutang
     ''' <summary>
     ''' Index 0 is unused: 1 holds the customer ID, 2 the display name.

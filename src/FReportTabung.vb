@@ -1,4 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
 Public Class FReportTabung
     ' Data Harga Tabung
     Dim ItemDataA(2) As String

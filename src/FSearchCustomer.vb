@@ -1,23 +1,20 @@
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.Shared
 Imports System.Data
-Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 Imports System.Drawing.Printing
 
 Public Class FSearchCustomer
 
     Sub PreformatDGVA()
-        Dim BtnUpdateA As New DataGridViewImageColumn
-        BtnUpdateA.HeaderText = ""
-        BtnUpdateA.Name = "ColSel"
-        BtnUpdateA.Image = My.Resources.right_arrow
-        BtnUpdateA.ImageLayout = DataGridViewImageCellLayout.NotSet
+        Dim ColSelect As New DataGridViewImageColumn
+        ColSelect.HeaderText = ""
+        ColSelect.Name = "ColSel"
+        ColSelect.Image = My.Resources.right_arrow
+        ColSelect.ImageLayout = DataGridViewImageCellLayout.NotSet
         ' Other methods read these columns by name; renaming one breaks them.
         DGV1.Columns.Add("custid", "id")
         DGV1.Columns.Add("custname", "Customer")
         DGV1.Columns.Add("custppn", "PPN")
-        DGV1.Columns.Add(BtnUpdateA)
+        DGV1.Columns.Add(ColSelect)
 
         DGV1.Columns("custid").Visible = False
         DGV1.Columns("custppn").Visible = False
@@ -66,68 +63,65 @@ Public Class FSearchCustomer
     ''' VVarCust names the calling screen. An unmatched value does nothing and the dialog stays
     ''' open. Only the sales transaction receives PPN.
     ''' </summary>
-    Sub SelectData(ByVal VVarCust As String, ByVal VCUstID As String, ByVal VCustName As String, ByVal VCUstPPN As String)
-        Dim LID As String = VCUstID
-        Dim LName As String = VCustName
-        Dim LPPN As String = VCUstPPN
+    Sub SelectData(ByVal VVarCust As String, ByVal VCustID As String, ByVal VCustName As String, ByVal VCustPPN As String)
 
         If VVarCust = "TubeAdd" Then
-            FMasterTube.SetDataOwn(LID, LName)
+            FMasterTube.SetDataOwn(VCustID, VCustName)
             Me.Close()
         End If
 
         If VVarCust = "TubeEdit" Then
-            FMasterTubeEdit.SetDataOwn(LID, LName)
+            FMasterTubeEdit.SetDataOwn(VCustID, VCustName)
             Me.Close()
         End If
 
         If VVarCust = "TransactionPenjualan" Then
-            FTransactionPenjualan.SetDataCust(LID, LName, LPPN)
+            FTransactionPenjualan.SetDataCust(VCustID, VCustName, VCustPPN)
             Me.Close()
         End If
 
         If VVarCust = "TubeReturn" Then
-            FTubeReturn.SetDataCust(LID, LName)
+            FTubeReturn.SetDataCust(VCustID, VCustName)
             Me.Close()
         End If
 
         If VVarCust = "TubeMove" Then
-            FTubeMutation.SetDataCust(LID, LName)
+            FTubeMutation.SetDataCust(VCustID, VCustName)
             Me.Close()
         End If
 
         If VVarCust = "PiutangPelunasan" Then
-            FTransactionPayment.SetDataCust(LID, LName)
+            FTransactionPayment.SetDataCust(VCustID, VCustName)
             Me.Close()
         End If
 
         If VVarCust = "ReportHargaB" Then
-            FReportHarga.SetDataCustB(LID, LName)
+            FReportHarga.SetDataCustB(VCustID, VCustName)
             Me.Close()
         End If
 
         If VVarCust = "ReportPenjualanA" Then
-            FReportPenjualan.SetDataCustA(LID, LName)
+            FReportPenjualan.SetDataCustA(VCustID, VCustName)
             Me.Close()
         End If
 
         If VVarCust = "ReportTabungB" Then
-            FReportTabung.SetDataCustB(LID, LName)
+            FReportTabung.SetDataCustB(VCustID, VCustName)
             Me.Close()
         End If
 
         If VVarCust = "ReportPiutangA" Then
-            FReportPiutang.SetDataCustA(LID, LName)
+            FReportPiutang.SetDataCustA(VCustID, VCustName)
             Me.Close()
         End If
 
         If VVarCust = "ReportPenerimaanA" Then
-            FReportPenerimaan.SetDataCustA(LID, LName)
+            FReportPenerimaan.SetDataCustA(VCustID, VCustName)
             Me.Close()
         End If
 
         If VVarCust = "ReportTabungOwnerA" Then
-            FReportTabungOwner.SetDataCustA(LID, LName)
+            FReportTabungOwner.SetDataCustA(VCustID, VCustName)
             Me.Close()
         End If
 
@@ -155,7 +149,7 @@ Public Class FSearchCustomer
     End Sub
 
     Private Sub tbsearch_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tbsearch.KeyPress
-        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
+        If e.KeyChar = ChrW(Keys.Enter) Then
             BtnSearch.PerformClick()
             ' Keeps the Enter key from reaching the text box.
             e.Handled = True

@@ -1,10 +1,10 @@
 Public Class FSearchItem
     Public Sub PreformatDGVA()
-        Dim Imgbtn1 As New DataGridViewImageColumn
-        Imgbtn1.HeaderText = ""
-        Imgbtn1.Name = "ColSel"
-        Imgbtn1.Image = My.Resources.right_arrow
-        Imgbtn1.ImageLayout = DataGridViewImageCellLayout.NotSet
+        Dim ColSelect As New DataGridViewImageColumn
+        ColSelect.HeaderText = ""
+        ColSelect.Name = "ColSel"
+        ColSelect.Image = My.Resources.right_arrow
+        ColSelect.ImageLayout = DataGridViewImageCellLayout.NotSet
 
         DGV1.Columns.Add("itemid", "id")
         DGV1.Columns.Add("itemname", "Item")
@@ -12,7 +12,7 @@ Public Class FSearchItem
         DGV1.Columns.Add("itemmetric", "Satuan")
         DGV1.Columns.Add("isformula", "Formula")
 
-        DGV1.Columns.Add(Imgbtn1)
+        DGV1.Columns.Add(ColSelect)
         DGV1.Columns("itemid").Visible = False
         DGV1.Columns("isformula").Visible = False
         DGV1.Columns("itemprefix").Visible = False

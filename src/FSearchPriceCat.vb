@@ -5,15 +5,15 @@ Public Class FSearchPriceCat
 
    
     Sub PreformatDGVA()
-        Dim DGVCol2 As New DataGridViewImageColumn
-        DGVCol2.HeaderText = ""
-        DGVCol2.Name = "ColSel"
-        DGVCol2.Image = My.Resources.right_arrow
-        DGVCol2.ImageLayout = DataGridViewImageCellLayout.NotSet
+        Dim ColSelect As New DataGridViewImageColumn
+        ColSelect.HeaderText = ""
+        ColSelect.Name = "ColSel"
+        ColSelect.Image = My.Resources.right_arrow
+        ColSelect.ImageLayout = DataGridViewImageCellLayout.NotSet
         DGV1.Columns.Add("pricecatid", "id")
         DGV1.Columns.Add("pricecatcode", "Kode Kategori")
         DGV1.Columns.Add("pricecatname", "Nama Kategori")
-        DGV1.Columns.Add(DGVCol2)
+        DGV1.Columns.Add(ColSelect)
 
         ' This id stays hidden, but SelectData sends it back together with the name.
         DGV1.Columns("pricecatid").Visible = False

@@ -91,7 +91,6 @@ Public Class FTransactionPenjualan
     Dim dtV As DataView
 
     Sub GetAllPrice()
-        dtV = New DataView
         dtPriceSave = New DataTable
 
         Dim qAllprice As String

@@ -1,26 +1,24 @@
-Imports CrystalDecisions.CrystalReports.Engine
-
 Public Class FTubeAfkir
 
     Sub PreformatDGVA()
 
-        Dim DGCheckColumn As New DataGridViewImageColumn
-        DGCheckColumn.HeaderText = ""
-        DGCheckColumn.Name = "ColSel"
-        DGCheckColumn.Image = My.Resources.right_arrow
-        DGCheckColumn.ImageLayout = DataGridViewImageCellLayout.NotSet
+        Dim ColSelect As New DataGridViewImageColumn
+        ColSelect.HeaderText = ""
+        ColSelect.Name = "ColSel"
+        ColSelect.Image = My.Resources.right_arrow
+        ColSelect.ImageLayout = DataGridViewImageCellLayout.NotSet
 
-        Dim DGCheckColumn1 As New DataGridViewImageColumn
-        DGCheckColumn1.HeaderText = ""
-        DGCheckColumn1.Name = "ColDel"
-        DGCheckColumn1.Image = My.Resources.trash
-        DGCheckColumn1.ImageLayout = DataGridViewImageCellLayout.NotSet
+        Dim ColDelete As New DataGridViewImageColumn
+        ColDelete.HeaderText = ""
+        ColDelete.Name = "ColDel"
+        ColDelete.Image = My.Resources.trash
+        ColDelete.ImageLayout = DataGridViewImageCellLayout.NotSet
 
 
         DGV1.Columns.Add("tubeid", "id")
         DGV1.Columns.Add("tubeserial", "Serial")
         DGV1.Columns.Add("tubeowner", "Pemilik")
-        DGV1.Columns.Add(DGCheckColumn1)
+        DGV1.Columns.Add(ColDelete)
 
 
         DGV1.Columns("tubeid").Visible = False

@@ -3,24 +3,24 @@ Public Class FTubeMutation
 
     Sub PreformatDGVA()
         'buat tampilan Grid
-        Dim DGVCol As New DataGridViewImageColumn()
-        DGVCol.HeaderText = ""
-        DGVCol.Name = "ColSel"
-        DGVCol.Image = My.Resources.right_arrow
-        DGVCol.ImageLayout = DataGridViewImageCellLayout.NotSet
+        Dim ColSelect As New DataGridViewImageColumn()
+        ColSelect.HeaderText = ""
+        ColSelect.Name = "ColSel"
+        ColSelect.Image = My.Resources.right_arrow
+        ColSelect.ImageLayout = DataGridViewImageCellLayout.NotSet
 
-        Dim DGVCol1 As New DataGridViewImageColumn()
-        DGVCol1.HeaderText = ""
-        DGVCol1.Name = "ColDel"
-        DGVCol1.Image = My.Resources.trash
-        DGVCol1.ImageLayout = DataGridViewImageCellLayout.NotSet
+        Dim ColDelete As New DataGridViewImageColumn()
+        ColDelete.HeaderText = ""
+        ColDelete.Name = "ColDel"
+        ColDelete.Image = My.Resources.trash
+        ColDelete.ImageLayout = DataGridViewImageCellLayout.NotSet
 
         DGV1.Columns.Add("tubeid", "id") '0
         DGV1.Columns.Add("tubeserial", "Serial") '1
         DGV1.Columns.Add("tubeowner", "Pemilik")
         DGV1.Columns.Add("tubepositionid", "Posisi ID")
         DGV1.Columns.Add("tubepositionname", "Posisi")
-        DGV1.Columns.Add(DGVCol1)
+        DGV1.Columns.Add(ColDelete)
 
         DGV1.Columns("tubepositionid").Visible = False
         DGV1.Columns("tubeid").Visible = False

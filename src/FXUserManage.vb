@@ -1,6 +1,5 @@
 Imports Telerik.WinControls.UI
 Imports Telerik.WinControls
-Imports Newtonsoft.Json
 
 Public Class FXUserManage
     Dim EditID As String
