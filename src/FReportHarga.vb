@@ -46,9 +46,9 @@ Public Class FReportHarga
     Dim CustDataB(2) As String
 
     'Get Customer Data From Form Search, without return format
-    Public Sub SetDataCustB(ByVal VCustID As String, ByVal VCUstName As String)
+    Public Sub SetDataCustB(ByVal VCustID As String, ByVal VCustName As String)
         CustDataB(1) = VCustID
-        CustDataB(2) = VCUstName
+        CustDataB(2) = VCustName
         tbcustB.Text = CustDataB(2)
     End Sub
 

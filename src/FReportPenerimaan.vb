@@ -23,9 +23,9 @@ Public Class FReportPenerimaan
         SIT.ShowDialog()
     End Sub
     Dim CustDataA(2) As String
-    Sub SetDataCustA(ByVal VCustID As String, ByVal VCUstName As String)
+    Sub SetDataCustA(ByVal VCustID As String, ByVal VCustName As String)
         CustDataA(1) = VCustID
-        CustDataA(2) = VCUstName
+        CustDataA(2) = VCustName
         tbcustA.Text = CustDataA(2)
     End Sub
     Private Sub BtnCustSearchA_Click(sender As Object, e As EventArgs) Handles BtnCustSearchA.Click

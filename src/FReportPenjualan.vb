@@ -33,9 +33,9 @@ Public Class FReportPenjualan
         f.ShowDialog()
     End Sub
 
-    Sub SetDataCustA(ByVal VCustID As String, ByVal VCUstName As String)
+    Sub SetDataCustA(ByVal VCustID As String, ByVal VCustName As String)
         CustDataA(1) = VCustID
-        CustDataA(2) = VCUstName
+        CustDataA(2) = VCustName
         tbcustA.Text = CustDataA(2)
     End Sub
 

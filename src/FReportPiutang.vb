@@ -4,16 +4,16 @@ Public Class FReportPiutang
     ''' </summary>
     Dim CustDataA(2) As String
 
-    Sub SetDataCustA(ByVal VCustID As String, ByVal VCUstName As String)
+    Sub SetDataCustA(ByVal VCustID As String, ByVal VCustName As String)
         CustDataA(1) = VCustID
-        CustDataA(2) = VCUstName
+        CustDataA(2) = VCustName
         tbcustA.Text = CustDataA(2)
     End Sub
 
     Private Sub BtnCustSearchA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCustSearchA.Click
-        Dim X As New FSearchCustomer
+        Dim FSrc As New FSearchCustomer
         VarSearchCust = "ReportPiutangA"
-        X.ShowDialog()
+        FSrc.ShowDialog()
     End Sub
 
     Private Sub BtnRepA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRepA.Click

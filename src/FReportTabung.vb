@@ -21,9 +21,9 @@ Public Class FReportTabung
     ''' <summary>
     ''' Same layout as ItemDataA: slot 1 is the ID, slot 2 the name.
     ''' </summary>
-    Sub SetDataCustB(ByVal VCustID As String, ByVal VCUstName As String)
+    Sub SetDataCustB(ByVal VCustID As String, ByVal VCustName As String)
         CustDataB(1) = VCustID
-        CustDataB(2) = VCUstName
+        CustDataB(2) = VCustName
         tbcustB.Text = CustDataB(2)
     End Sub
 
@@ -73,9 +73,9 @@ Public Class FReportTabung
         ' runs.
         If section = "" Then CRV1.ReportSource = Nothing : Exit Sub
         ' Drops the trailing comma, e.g. "'R','A'," becomes "'R','A'".
-        section = section.ToString.Substring(0, section.Length - 1)
+        section = section.Substring(0, section.Length - 1)
         ' Drops the trailing "/ ", e.g. "Input / Jual / " becomes "Input / Jual ".
-        VTitle = VTitle.ToString.Substring(0, VTitle.Length - 2)
+        VTitle = VTitle.Substring(0, VTitle.Length - 2)
         VR = "select date_format(a.histdate,'%d/%m/%y') as `mutdate`, a.tubeserial as `tubeserial`, tubecatname ,"
         ' Rows of category AF also carry their reference code in the remarks column.
         VR += " if(a.histcat = 'AF',concat(ucase(a.histremarks),' - ', ucase(a.histrefcode)),ucase(a.histremarks)) as `remarks`"
@@ -97,8 +97,7 @@ Public Class FReportTabung
         If DA.Rows.Count = 0 Then MCommon.SMessage("Data Tidak Ditemukan") : Exit Sub
 
         Dim CR As New CRReportTabungA
-        Dim VStringDate As String = ""
-        VStringDate = Format(DTP1A.Value, "dd/MM/yyyy") & " s/d " & Format(DTP2A.Value, "dd/MM/yyyy")
+        Dim VStringDate As String = Format(DTP1A.Value, "dd/MM/yyyy") & " s/d " & Format(DTP2A.Value, "dd/MM/yyyy")
         CR.SetDataSource(DA)
         CR.SetParameterValue("VarPeriode", VStringDate)
         CR.SetParameterValue("VarItem", StringItem)

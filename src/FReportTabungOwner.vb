@@ -4,9 +4,9 @@ Public Class FReportTabungOwner
     ''' </summary>
     Dim CustDataA(2) As String
 
-    Public Sub SetDataCustA(ByVal VCustID As String, ByVal VCUstName As String)
+    Public Sub SetDataCustA(ByVal VCustID As String, ByVal VCustName As String)
         CustDataA(1) = VCustID
-        CustDataA(2) = VCUstName
+        CustDataA(2) = VCustName
         tbcustA.Text = CustDataA(2)
     End Sub
     Private Sub BtnCustSearchA_Click(sender As Object, e As EventArgs) Handles BtnCustSearchA.Click

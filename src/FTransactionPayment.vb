@@ -84,9 +84,9 @@ Public Class FTransactionPayment
 
 #Region "Customer"
 
-    Sub SetDataCust(ByVal VCustID As String, ByVal VCUstName As String)
+    Sub SetDataCust(ByVal VCustID As String, ByVal VCustName As String)
         CustData(1) = VCustID
-        CustData(2) = VCUstName
+        CustData(2) = VCustName
 
         tbcustname.Text = CustData(2)
 

@@ -35,7 +35,7 @@ Public Class FTubeAfkir
     Sub InsertDataTube(ByVal VTubeID As String, VTubeSerial As String, VTubeOwner As String)
         For j As Integer = 0 To DGV1.Rows.Count - 1
             ' A cylinder already listed is skipped by id, so scanning it twice adds one row.
-            If DGV1.Rows(j).Cells("tubeid").Value.ToString = VTubeID.ToString Then Exit Sub
+            If DGV1.Rows(j).Cells("tubeid").Value.ToString = VTubeID Then Exit Sub
         Next
 
         DGV1.Rows.Add()
@@ -133,7 +133,7 @@ Public Class FTubeAfkir
         Dim vdefectdate, vremarks As String
         Dim count As Integer = 1
         ' Index 0 stays unused; the header goes in 1 and each grid row in the next index.
-        Dim response(count) As String
+        Dim request(count) As String
         Dim TDetail(1, 2) As String
         vremarks = tbRemarks.Text
         vdefectdate = Format(DTP1.Value, "yyyy-MM-dd")
@@ -150,10 +150,10 @@ Public Class FTubeAfkir
         TempVal(2) = vremarks
         TempVal(3) = VUserName
 
-        response(count) = QInstJSON("cy_tubedefect", TempCol, TempVal, "", "")
+        request(count) = QInstJSON("cy_tubedefect", TempCol, TempVal, "", "")
         For i As Integer = 0 To DGV1.Rows.Count - 1 Step 1
             count = count + 1
-            ReDim Preserve response(count)
+            ReDim Preserve request(count)
             Dim vtubeid, vtubeserial As String
             vtubeid = DGV1.Rows(i).Cells("tubeid").Value
             vtubeserial = DGV1.Rows(i).Cells("tubeserial").Value
@@ -167,18 +167,18 @@ Public Class FTubeAfkir
             TempVal3(2) = vtubeserial
 
             ' Detail entries are bracketed as one list: the first row passes "[", the last passes
-            ' "]", and a single row passes both. With three rows, response(2) opens, response(3)
-            ' has neither and response(4) closes.
+            ' "]", and a single row passes both. With three rows, request(2) opens, request(3)
+            ' has neither and request(4) closes.
             If DGV1.Rows.Count = 1 Then
-                response(count) = QInstJSON("cy_tubedetail", TempCol3, TempVal3, "[", "]")
+                request(count) = QInstJSON("cy_tubedetail", TempCol3, TempVal3, "[", "]")
             Else
                 If i = 0 Then
-                    response(count) = QInstJSON("cy_tubedetail", TempCol3, TempVal3, "[", "")
+                    request(count) = QInstJSON("cy_tubedetail", TempCol3, TempVal3, "[", "")
                 Else
                     If i = DGV1.Rows.Count - 1 Then
-                        response(count) = QInstJSON("", TempCol3, TempVal3, "", "]")
+                        request(count) = QInstJSON("", TempCol3, TempVal3, "", "]")
                     Else
-                        response(count) = QInstJSON("", TempCol3, TempVal3, "", "")
+                        request(count) = QInstJSON("", TempCol3, TempVal3, "", "")
                     End If
                 End If
             End If
@@ -187,7 +187,7 @@ Public Class FTubeAfkir
         TDetail(1, 1) = "POST"
         TDetail(1, 2) = "cy_transtubedefect"
 
-        QExecuteJSON(response, TDetail, dt, "{", "}")
+        QExecuteJSON(request, TDetail, dt, "{", "}")
 
         ' The list is cleared only on success, so a failed save keeps the batch on screen.
         If DValid = "" Then

@@ -48,7 +48,7 @@ Public Class FTubeMutation
 
     Sub InsertDataTube(VTubeID As String, VTubeSerial As String, VTubePositionID As String, VTubePositionName As String, VTubeOwner As String)
         For x = 0 To DGV1.Rows.Count - 1
-            If DGV1.Rows(x).Cells("tubeid").Value.ToString = VTubeID.ToString Then
+            If DGV1.Rows(x).Cells("tubeid").Value.ToString = VTubeID Then
                 Exit Sub
             End If
         Next
@@ -168,7 +168,7 @@ Public Class FTubeMutation
         Dim VCustName As String
 
         Dim NQ(NV) As String
-        Dim xmid(1, 2) As String
+        Dim VMethod(1, 2) As String
 
 
         Rmk = tbRemarks.Text
@@ -235,10 +235,10 @@ Public Class FTubeMutation
 
         Next
 
-        xmid(1, 1) = "POST"
-        xmid(1, 2) = "cy_transtubemutation"
+        VMethod(1, 1) = "POST"
+        VMethod(1, 2) = "cy_transtubemutation"
 
-        QExecuteJSON(NQ, xmid, dt, "{", "}")
+        QExecuteJSON(NQ, VMethod, dt, "{", "}")
 
         If DValid = "" Then
             SMessage("Tabung Mutasi - Disimpan")

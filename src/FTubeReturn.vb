@@ -16,10 +16,10 @@ Public Class FTubeReturn
         colsel.Image = My.Resources.right_arrow
         colsel.ImageLayout = DataGridViewImageCellLayout.NotSet
 
-        Dim result_DataGridViewTextBoxColumn As New DataGridViewCheckBoxColumn
-        result_DataGridViewTextBoxColumn.HeaderText = ""
-        result_DataGridViewTextBoxColumn.Name = "ColPick"
-        DGV1.Columns.Add(result_DataGridViewTextBoxColumn)
+        Dim colPick As New DataGridViewCheckBoxColumn
+        colPick.HeaderText = ""
+        colPick.Name = "ColPick"
+        DGV1.Columns.Add(colPick)
 
         DGV1.Columns.Add("tubeid", "id")
         DGV1.Columns.Add("tubeserial", "Serial")
