@@ -1,7 +1,3 @@
-Imports Telerik.WinControls
-Imports Telerik.WinControls.UI
-
-
 Public Class FChangePassword
 
 

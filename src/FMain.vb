@@ -1,5 +1,4 @@
 Imports Telerik.WinControls.UI
-Imports RallaBex.MVariable
 
 ''' <summary>
 ''' Main window: hosts every screen as a tab in PVMain and keeps one tab per screen, matched by tab

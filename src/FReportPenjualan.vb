@@ -1,4 +1,3 @@
-Imports System.Drawing.Printing
 Public Class FReportPenjualan
     ''' <summary>
     ''' Slots 1 (id) and 2 (name) are used; slot 0 never is. Both start as Nothing, which the

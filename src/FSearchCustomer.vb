@@ -1,7 +1,3 @@
-Imports System.Data
-Imports Newtonsoft.Json.Linq
-Imports System.Drawing.Printing
-
 Public Class FSearchCustomer
 
     Sub PreformatDGVA()

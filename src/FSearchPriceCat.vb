@@ -1,5 +1,3 @@
-Imports Telerik.WinControls.UI
-
 Public Class FSearchPriceCat
 
 

@@ -381,7 +381,7 @@ Public Class FTransactionPenjualan
 
         End If
 
-        CalculateTUbeData()
+        CalculateTubeData()
         CalculatePrice()
 
 
@@ -554,7 +554,7 @@ Public Class FTransactionPenjualan
             End If
         End If
         CalculatePrice()
-        CalculateTUbeData()
+        CalculateTubeData()
     End Sub
 
     Public Sub ShowSearchItem(ByVal VKeyword As String)
@@ -631,10 +631,8 @@ Public Class FTransactionPenjualan
             Else
 
                 Dim dtChecker As DataTable
-                Dim tbsearchwhitespace As String
                 dtChecker = New DataTable
-                tbsearchwhitespace = tbsearch.Text
-                MConnJSON.JsonSpecial("select * from t_tubecategory where (tubecatname = '" + SqlText(tbsearchwhitespace.Replace(" ", "")) + "') and tubecatstatus = '' and status = ''", dtChecker)
+                MConnJSON.JsonSpecial("select * from t_tubecategory where (tubecatname = '" + SqlText(tbsearch.Text.Replace(" ", "")) + "') and tubecatstatus = '' and status = ''", dtChecker)
                 If dtChecker.Rows.Count = 1 Then
                     InsertItemQty(dtChecker.Rows(0).Item("tubecatid"))
                 Else
@@ -731,7 +729,7 @@ Public Class FTransactionPenjualan
 
     End Sub
 
-    Public Sub CalculateTUbeData()
+    Public Sub CalculateTubeData()
 
         Dim qty_fensarex As Integer = 0
         Dim qty_mr As Integer = 0
@@ -1151,7 +1149,7 @@ Public Class FTransactionPenjualan
                 End If
             Next
 
-            CalculateTUbeData()
+            CalculateTubeData()
             CalculatePrice()
 
         End If
@@ -1352,7 +1350,7 @@ Public Class FTransactionPenjualan
                 DGV2.Rows(DGV2.Rows.Count - 1).Cells("tubecatidb").Value = dtView(0).Item("tubecatid")
                 DGV2.Rows(DGV2.Rows.Count - 1).Cells("tubecatnameb").Value = dtView(0).Item("tubecatname")
                 EditItemOnlyQty(dtView(0).Item("tubecatid"), "+1")
-                CalculateTUbeData()
+                CalculateTubeData()
 
             Else
                 MCommon.SMessage("Tabung Sudah Dipilih")
@@ -1369,7 +1367,7 @@ Public Class FTransactionPenjualan
             item1 = DGV2.CurrentRow.Cells("tubecatidb").Value.ToString
             DGV2.Rows.RemoveAt(DGV2.CurrentRow.Index)
             EditItemOnlyQty(item1, "-1")
-            CalculateTUbeData()
+            CalculateTubeData()
         End If
     End Sub
 
@@ -1419,11 +1417,11 @@ Public Class FTransactionPenjualan
         If tubehasformula = 1 Then
             qtytubemr = Val(tbtotaltubebbs.Text) + Val(tbtotaltubemr.Text)
             EditItemOnlyQty(tubeidformula, qtytubemr)
-            CalculateTUbeData()
+            CalculateTubeData()
         Else
             MCommon.SMessage("Jumlah Tabung MR Salah")
             tbtotaltubemr.Text = LastQtyMR
-            CalculateTUbeData()
+            CalculateTubeData()
         End If
 
 

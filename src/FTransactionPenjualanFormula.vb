@@ -49,16 +49,16 @@ Public Class FTransactionPenjualanFormula
     Private Sub BtnSearch_Click(sender As Object, e As EventArgs) Handles BtnSearch.Click
         If MVariable.VarSearchFormula = "TransactionPenjualan" Then
             Dim qty As String = tbqty.Text
-            Dim fomula As String
+            Dim formulaText As String
             ' tbhasilb only changes through FormulaHasil, so a mismatch means tbhasil was typed by
             ' hand, and the text then shows that factor instead of the Var and M. Jenis breakdown.
             If tbhasilb.Text = tbhasil.Text Then
-                fomula = tbta.Text & " - " & tbtb.Text & " x " & (Val(tbvar.Text) / 1000) & " x " & tbmjenis.Text.Replace(".", ",")
+                formulaText = tbta.Text & " - " & tbtb.Text & " x " & (Val(tbvar.Text) / 1000) & " x " & tbmjenis.Text.Replace(".", ",")
             Else
-                fomula = tbta.Text & " - " & tbtb.Text & " x " & tbhasil.Text
+                formulaText = tbta.Text & " - " & tbtb.Text & " x " & tbhasil.Text
             End If
 
-            FTransactionPenjualan.SetFormulaData(qty, fomula)
+            FTransactionPenjualan.SetFormulaData(qty, formulaText)
         End If
         Me.Close()
 

@@ -1,6 +1,3 @@
-Imports Telerik.WinControls
-Imports Telerik.WinControls.UI
-
 Public Class FTransactionPrint
 
     Sub PreformatDGVA()

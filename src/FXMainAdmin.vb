@@ -1,4 +1,3 @@
-Imports System.Drawing
 Imports Telerik.WinControls
 Imports Telerik.WinControls.UI
 Public Class FXMainAdmin

@@ -1,6 +1,3 @@
-Imports Telerik.WinControls.UI
-Imports Telerik.WinControls
-
 Public Class FXUserManage
     Dim EditID As String
 

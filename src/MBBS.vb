@@ -1,5 +1,3 @@
-Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.Shared
 Module MBBS
     Public Sub getconfigprinter()
         Dim line As String
